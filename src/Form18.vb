@@ -1,0 +1,3 @@
+Public Class Form18
+
+End Class

@@ -1,0 +1,3 @@
+Public Class Form61
+
+End Class
