@@ -258,9 +258,9 @@ Public Class Form10
             ' A two-character answer gets one fewer space, so the mark stays in the same column as
             ' for one-character answers.
             If TextBox1.Text.Length = 2 Then
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "  " + maru + vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "  " + maru + vbCrLf
             Else
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "   " + maru + vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "   " + maru + vbCrLf
             End If
         End If
 

@@ -232,9 +232,9 @@ Public Class Form11
         If TextBox1.Text <> "" Then
             ' Two-character answers get one space less, which keeps the marks in a column.
             If TextBox1.Text.Length = 2 Then
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "  " & maru & Chr(13)
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "  " & maru & vbCrLf
             Else
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "   " & maru & Chr(13)
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "   " & maru & vbCrLf
             End If
         End If
         Button1.Show()

@@ -396,9 +396,9 @@ Public Class Form12
         If TextBox1.Text <> "" Then
             ' Pads so the marks line up: "12" gets two spaces and "5" gets three.
             If TextBox1.Text.Length = 2 Then
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "  " & maru & vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "  " & maru & vbCrLf
             Else
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "   " & maru & vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst & "=" & iniro & TextBox1.Text & "   " & maru & vbCrLf
 
             End If
 

@@ -389,9 +389,9 @@ Public Class Form20
             ' Two-character answers get two spaces and one-character answers get three. This makes
             ' both end at the same column before the mark.
             If TextBox1.Text.Length = 2 Then
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst + "=" + iniro + TextBox1.Text + "  " + maru + vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst + "=" + iniro + TextBox1.Text + "  " + maru + vbCrLf
             Else
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst + "=" + iniro + TextBox1.Text + "   " + maru + vbCr
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text & monst + "=" + iniro + TextBox1.Text + "   " + maru + vbCrLf
             End If
         End If
 

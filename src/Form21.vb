@@ -359,9 +359,9 @@ Public Class Form21
         If TextBox1.Text <> "" Then
             ' Two-character answers get one fewer space so the marks stay in one column.
             If TextBox1.Text.Length = 2 Then
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "  " + maru + Chr(13)
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "  " + maru + vbCrLf
             Else
-                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "   " + maru + Chr(13)
+                Form2.RichTextBox1.Text = Form2.RichTextBox1.Text + monst + "=" + iniro + TextBox1.Text + "   " + maru + vbCrLf
             End If
         End If
         TextBox1.Text = ""

@@ -305,7 +305,7 @@ Public Class Form51
                     For u = +1 To ia
                         maruhikumaru = maruhikumaru + " "
                     Next
-                    Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + "=" + TextBox1.Text + maruhikumaru + maru + Chr(13)
+                    Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + "=" + TextBox1.Text + maruhikumaru + maru + vbCrLf
                     PictureBox3.Image = img
                     chan = True
                     TextBox1.Text = ""

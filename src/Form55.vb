@@ -418,7 +418,7 @@ Public Class Form55
         For i As Integer = 1 To su
             kuki = kuki + " "
         Next
-        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + "=" + TextBox1.Text + kuki + maru + vbCr
+        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + "=" + TextBox1.Text + kuki + maru + vbCrLf
 
         ' The mark was drawn into img after it was assigned, so it is assigned again to show the
         ' change.

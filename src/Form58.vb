@@ -330,8 +330,7 @@ Public Class Form58
         For i As Integer = 1 To k
             s = s + " "
         Next
-        ' Lines end with vbCr only.
-        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + m4st + "=" + TextBox1.Text + s + maru + vbCr
+        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + m4st + "=" + TextBox1.Text + s + maru + vbCrLf
         ' The image is assigned again so the box shows the mark just drawn into the bitmap.
         PictureBox3.Image = img
 

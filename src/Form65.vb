@@ -151,7 +151,7 @@ Public Class Form65
                     For k = 1 To numn
                         sbk = sbk & " "
                     Next
-                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text & sst & "×" & hht & "=" & TextBox1.Text & sbk & maru & vbCr
+                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text & sst & "×" & hht & "=" & TextBox1.Text & sbk & maru & vbCrLf
                     PictureBox2.Image = img
                     ' Any answer, right or wrong, allows the next question, but a wrong one leaves
                     ' chanok False so the same question can still be retried and logged again.

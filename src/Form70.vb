@@ -358,7 +358,7 @@ Public Class Form70
                         spc = spc & " "
                     Next
 
-                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text + monst + "=" + TextBox1.Text + spc + maru + vbCr
+                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text + monst + "=" + TextBox1.Text + spc + maru + vbCrLf
                     PictureBox2.Image = img
 
                     chan = True

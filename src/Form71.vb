@@ -438,7 +438,7 @@ Public Class Form71
                         spw += " "
                     Next
 
-                    Form61.RichTextBox1.Text = (Form61.RichTextBox1.Text + monst + "=" + (TextBox1.Text) + spw + maru + vbCr)
+                    Form61.RichTextBox1.Text = (Form61.RichTextBox1.Text + monst + "=" + (TextBox1.Text) + spw + maru + vbCrLf)
 
                     PictureBox2.Image = img
                     ' Any attempt, right or wrong, allows skipping to the next problem.

@@ -1,0 +1,119 @@
+''' <summary>
+''' The six games of two cards: Form10, Form11 and Form12 add the cards; Form20, Form21 and Form22
+''' turn the right card first. Button1 to Button3 pick red/minus, black/plus and white/none.
+''' </summary>
+Public Class CardGameTests
+    ' Deck values 1 to 13 are +1 to +13 (♠, black), 14 to 26 are -1 to -13 (♡, red).
+    <Theory>
+    <InlineData(1, "Form10", "Form16", "4", "♠7 @♡3 =黒4   ○")>
+    <InlineData(2, "Form11", "Form17", "4", "黒7 @赤3 =黒4   ○")>
+    <InlineData(3, "Form12", "Form18", "4", "+7 @-3 =＋4   ○")>
+    <InlineData(4, "Form20", "Form19", "10", "♠7 ¿♡3 =黒10  ○")>
+    <InlineData(5, "Form21", "Form25", "10", "黒7 ¿赤3 =黒10  ○")>
+    <InlineData(6, "Form22", "Form26", "10", "+7 ¿(-3) =＋10  ○")>
+    Sub GameFromTheMenuMarksAnswersInTheLog(menuButton As Integer, name As String, example As String, right As String, line As String)
+        Run(Sub()
+                Deal(Game(name), 7, 16, 4, 4)
+                Forms.Form1.Show()
+                Click(Forms.Form1, "Button" & menuButton)
+                Dim g = Game(name)
+                Assert.True(Forms.Form2.Visible)
+                Click(g, "Button2")
+                Type(g, right)
+                Press(g, Keys.Enter)
+                Press(g, Keys.Escape)
+                Click(g, "Button1")
+                Type(g, "0")
+                Click(g, "Button4")
+                Dim log = Forms.Form2.RichTextBox1.Lines
+                Assert.Equal(line, log(0))
+                Assert.EndsWith("×", log(1))
+                Click(g, "Button7")
+                Assert.True(Application.OpenForms(example).Visible)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Form10", 4, 0, 11)>
+    <InlineData("Form11", 4, 0, 11)>
+    <InlineData("Form12", 4, 0, 11)>
+    <InlineData("Form20", 10, 0, 11)>
+    <InlineData("Form21", 10, 0, 11)>
+    <InlineData("Form22", 10, 0, 11)>
+    Sub ColourOrSignAndNumberFollowTheRule(name As String, plus As Integer, tie As Integer, minus As Integer)
+        Run(Sub()
+                ' Adding: ♠7 ♡3 gives +4, ♠4 ♡4 gives 0, ♡5 ♡6 gives -11. Turning the right card:
+                ' ♠7 ♡3 gives +10, ♠4 ♠4 gives 0, ♡5 ♠6 gives -11.
+                Dim adds = name < "Form20"
+                Deal(Game(name), 7, 16, 4, If(adds, 17, 4), 18, If(adds, 19, 6), 7, 16)
+                Dim g = Game(name)
+                g.Show()
+                For Each q In {({"Button2", plus}), ({"Button3", tie}), ({"Button1", minus}), ({"Button1", plus})}
+                    Click(g, q(0))
+                    Type(g, q(1).ToString)
+                    Press(g, Keys.Enter)
+                    Press(g, Keys.Escape)
+                Next
+                Assert.Equal({"○", "○", "○", "×"}, Forms.Form2.RichTextBox1.Lines.Take(4).Select(Function(l) l.Substring(l.Length - 1)))
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Form10")>
+    <InlineData("Form11")>
+    <InlineData("Form12")>
+    <InlineData("Form20")>
+    <InlineData("Form21")>
+    <InlineData("Form22")>
+    Sub QuestionWaitsForAColourAndAnAnswer(name As String)
+        Run(Sub()
+                Deal(Game(name), 7, 16, 4, 4)
+                Dim g = Game(name)
+                g.Show()
+                Press(g, Keys.Escape)
+                Type(g, "4")
+                Press(g, Keys.Enter)
+                Assert.Equal("", Forms.Form2.RichTextBox1.Text)
+                Click(g, "Button3")
+                Press(g, Keys.F4)
+                Press(g, Keys.Enter)
+                Assert.Equal("", Forms.Form2.RichTextBox1.Text)
+                Press(g, Keys.F2)
+                Press(g, Keys.Enter)
+                Press(g, Keys.Enter)
+                Assert.Equal(1, Forms.Form2.RichTextBox1.Lines.Count(Function(l) l <> ""))
+                Assert.Contains("7 ", Forms.Form2.RichTextBox1.Text)
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Form10", "Form5")>
+    <InlineData("Form11", "Form6")>
+    <InlineData("Form12", "Form7")>
+    <InlineData("Form20", "Form27")>
+    <InlineData("Form21", "Form28")>
+    <InlineData("Form22", "Form29")>
+    Sub ReportEveryTenQuestionsAsksToGoOn(name As String, report As String)
+        Dim reports As New List(Of String)
+        Dim g As Form = Nothing
+        Run(Sub()
+                ' With every card +1 the sum is 黒2 (＋2) and the turned difference is 白0 (なし0).
+                Deal(Game(name), Enumerable.Repeat(1, 60).ToArray())
+                g = Game(name)
+                g.Show()
+                For i = 1 To 20
+                    Press(g, Keys.Escape)
+                    Click(g, If(name < "Form20", "Button2", "Button3"))
+                    Type(g, If((i - 1) Mod 10 >= 7, "9", If(name < "Form20", "2", "0")))
+                    Press(g, Keys.Enter)
+                    If i = 10 Then Assert.True(g.Visible)
+                Next
+            End Sub, Sub(f)
+                         Assert.Equal(report, f.Name)
+                         reports.Add(f.Controls("Label1").Text & f.Controls("Label2").Text)
+                         Click(f, If(reports.Count = 1, "Button1", "Button2"))
+                     End Sub)
+        Assert.Equal({"問題10問中の正答数7で,正答率70％です。続けますか？", "問題20問中の正答数14で,正答率70％です。続けますか？"}, reports)
+        Assert.True(g.IsDisposed)
+    End Sub
+End Class
