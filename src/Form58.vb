@@ -366,9 +366,9 @@ Public Class Form58
         sw.Reset()
         Label6.Text = "時間 00:00.00" : Label4.Text = "問題数" : Label5.Text = "正答数"
         ' The bitmap is 170 by 170, so this rectangle covers all of it. That blank bitmap then
-        ' replaces the first two cards.
+        ' replaces all four cards.
         g.FillRectangle(Brushes.White, 0, 0, 175, 243)
-        PictureBox1.Image = img : PictureBox2.Image = img
+        PictureBox1.Image = img : PictureBox2.Image = img : PictureBox4.Image = img : PictureBox5.Image = img
         TextBox1.Focus() : mondaisu = 0 : seitousu = 0
         Label10.Text = "の時の問題数と正答数を知らせる"
         chan = True : chanok = False : Label6.ForeColor = Color.Black
