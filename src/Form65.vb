@@ -69,7 +69,7 @@ Public Class Form65
         Label4.Text = "問題数" : Label5.Text = "正答数" : Label6.Text = "時間 00:00.00"
 
         Label6.ForeColor = Color.Black
-        sw.Stop() : Timer1.Enabled = False
+        sw.Reset() : Timer1.Enabled = False
         ss = 1 : hh = 1
         For i = 0 To 100
             gdata(i) = "" : gdatakai(i) = 0

@@ -3,7 +3,7 @@
 ''' an answer key from gdatakai on the following page.
 ''' </summary>
 Public Class Form66
-    Dim fnt As New Font("ＭＳ ゴシック", 12)
+    Dim fnt As New Font("ＭＳ ゴシック", 10)
     Dim page As Integer
 
     Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
@@ -19,7 +19,7 @@ Public Class Form66
         For n = 1 To 81
             Dim s As String = Form65.gdata(n) & "="
             If page = 2 Then s = s & Form65.gdatakai(n)
-            e.Graphics.DrawString(s, fnt, Brushes.Black, 40 + ((n - 1) Mod 9) * 84, 100 + ((n - 1) \ 9) * 40)
+            e.Graphics.DrawString(s, fnt, Brushes.Black, 40 + ((n - 1) Mod 9) * 62, 100 + ((n - 1) \ 9) * 30)
         Next
         e.HasMorePages = (page = 1)
     End Sub

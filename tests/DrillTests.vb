@@ -1,0 +1,103 @@
+Imports System.Drawing.Printing
+Imports System.Text.RegularExpressions
+
+''' <summary>
+''' The number drills: 九九 in order (Form65) with its printed sheet (Form66), and the signed number
+''' drills of 100 (Form70) and 152 (Form71) problems.
+''' </summary>
+Public Class DrillTests
+    ''' <summary>Works out a problem of Form70 or Form71 such as "(-3)+(+5)", "  -3+5" or " 3×4".</summary>
+    Private Shared Function Solve(problem As String) As Integer
+        Dim m = Regex.Match(Regex.Replace(problem, "[ ()]", ""), "^([+-]?\d)([+×-])([+-]?\d)$")
+        Dim a = CInt(m.Groups(1).Value), b = CInt(m.Groups(3).Value)
+        Return If(m.Groups(2).Value = "+", a + b, If(m.Groups(2).Value = "-", a - b, a * b))
+    End Function
+
+    ''' <summary>Deals the next problem of a drill and answers it right.</summary>
+    Private Shared Sub AnswerRight(drill As Form, answer As Func(Of Integer))
+        Press(drill, Keys.Escape)
+        Type(drill, answer().ToString)
+        Press(drill, Keys.Enter)
+    End Sub
+
+    <Fact>
+    Sub MultiplicationFromTheMenuGoesInOrder()
+        Run(Sub()
+                Forms.Form1.Show()
+                Click(Forms.Form1, "Button10")
+                Dim d = Forms.Form65
+                Assert.True(Forms.Form61.Visible)
+                AnswerRight(d, Function() 1)
+                Click(d, "Button2")
+                Type(d, "3")
+                Press(d, Keys.Enter)
+                Assert.Equal({"1×1=1            ○", "1×2=3            ×"}, Forms.Form61.RichTextBox1.Lines.Take(2))
+                Assert.Equal("問題数：2", d.Label4.Text)
+                Assert.Equal("正答数：1", d.Label5.Text)
+                WaitUntil(Function() d.Label6.Text <> "時間")
+                Assert.Matches("^時間 00:0\d\.\d\d$", d.Label6.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub MultiplicationEndsAfterAllEightyOne()
+        Dim boxes = Run(Sub()
+                            Dim d = Forms.Form65
+                            d.Show()
+                            For n = 1 To 81
+                                Press(d, Keys.Escape)
+                                Assert.Equal($"{(n - 1) \ 9 + 1}×{(n - 1) Mod 9 + 1}", d.gdata(n))
+                                If n = 81 Then Assert.Equal("正答数：80", d.Label5.Text)
+                                Type(d, (((n - 1) \ 9 + 1) * ((n - 1) Mod 9 + 1)).ToString)
+                                Press(d, Keys.Enter)
+                            Next
+                            Assert.Equal("問題数", d.Label4.Text)
+                            Assert.Equal("", Forms.Form61.RichTextBox1.Text)
+                        End Sub)
+        Assert.Equal("九九が全て終了しました!" & vbCr & vbCr & "リセットします。", Message(boxes.Single()))
+    End Sub
+
+    <Fact>
+    Sub MultiplicationResetStartsTheClockAgain()
+        Run(Sub()
+                Dim d = Forms.Form65
+                d.Show()
+                Press(d, Keys.Escape)
+                WaitUntil(Function() d.Label6.Text.StartsWith("時間 00:01"))
+                Click(d, "Button3")
+                Press(d, Keys.Escape)
+                WaitUntil(Function() d.Label6.Text <> "時間 00:00.00")
+                Assert.StartsWith("時間 00:00.", d.Label6.Text)
+            End Sub)
+    End Sub
+    <Fact>
+    Sub SheetPrintsTheProblemsThenTheAnswers()
+        ' The printer stand-in (stubs/printer.sh) writes each print as a PDF file into ~/PDF.
+        Dim folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        IO.Directory.CreateDirectory(folder)
+        Dim before = IO.Directory.GetFiles(folder)
+        Run(Sub()
+                Forms.Form1.Show()
+                Click(Forms.Form1, "Button10")
+                Click(Forms.Form65, "Button4")
+                Assert.Equal("3×4", Forms.Form65.gdata(22))
+                Assert.Equal(12, Forms.Form65.gdatakai(22))
+                Assert.True(Forms.Form66.Visible)
+                Click(Forms.Form66, "Button1")
+            End Sub)
+        Dim clock = Diagnostics.Stopwatch.StartNew()
+        Do Until IO.Directory.GetFiles(folder).Length > before.Length OrElse clock.Elapsed.TotalSeconds > 20
+            Threading.Thread.Sleep(100)
+        Loop
+        Threading.Thread.Sleep(500)
+        Dim pdf = IO.Directory.GetFiles(folder).Except(before).Single()
+        Dim pages = Process.Start(New ProcessStartInfo("pdftotext", $"-layout ""{pdf}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd().Split(ChrW(12))
+        Assert.Contains("九九練習(順)問題", pages(0))
+        Assert.Contains("3×4=", pages(0))
+        Assert.Contains("9×9=", pages(0))
+        Assert.DoesNotContain("=12", pages(0))
+        Assert.Contains("九九練習(順)解答", pages(1))
+        Assert.Contains("3×4=12", pages(1))
+        Assert.Contains("9×9=81", pages(1))
+    End Sub
+End Class
