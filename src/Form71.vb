@@ -448,7 +448,7 @@ Public Class Form71
                         sw.Stop()
                         Timer1.Enabled = False
                         Label6.ForeColor = Color.Red
-                        MessageBox.Show("100問になりました!")
+                        MessageBox.Show("152問になりました!")
                         MessageBox.Show("リセットします。")
                         Restart()
 

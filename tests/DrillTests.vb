@@ -100,4 +100,73 @@ Public Class DrillTests
         Assert.Contains("3×4=12", pages(1))
         Assert.Contains("9×9=81", pages(1))
     End Sub
+    <Theory>
+    <InlineData(11, "Form70")>
+    <InlineData(12, "Form71")>
+    Sub SignedDrillFromTheMenuMarksAnswersUntilTimeUp(menuButton As Integer, name As String)
+        Dim boxes = Run(Sub()
+                            Forms.Form1.Show()
+                            Click(Forms.Form1, "Button" & menuButton)
+                            Dim d = Game(name)
+                            Assert.True(Forms.Form61.Visible)
+                            d.Controls("TextBox2").Text = "1"
+                            Press(d, Keys.Escape)
+                            Dim problem As String = CallByName(d, "monst", CallType.Get)
+                            Dim answer = Solve(problem)
+                            Type(d, Math.Abs(answer).ToString)
+                            Press(d, Keys.F1)
+                            Assert.Equal("-" & Math.Abs(answer), d.Controls("TextBox1").Text)
+                            If answer >= 0 Then Press(d, Keys.F1)
+                            Press(d, Keys.Enter)
+                            Press(d, Keys.Escape)
+                            Type(d, "99")
+                            Press(d, Keys.Enter)
+                            Dim log = Forms.Form61.RichTextBox1.Lines
+                            Assert.Matches("^" & Regex.Escape(problem & "=" & answer) & " *○$", log(0))
+                            Assert.Matches("=99 *×$", log(1))
+                            WaitUntil(Function() d.Controls("Label6").Text = "時間 1秒")
+                            Assert.Equal("時間 1秒", d.Controls("Label6").Text)
+                        End Sub)
+        Assert.Equal("時間が1秒に達しました!" & vbCr & vbCr & "リセットします。", Message(boxes.Single()))
+    End Sub
+
+    ' The problem shapes: "(-3)+(+5)", "0-(+2)", "  -3+5", " 3×4" and "(-3)×0".
+    <Theory>
+    <InlineData("Form70", "RadioButton1", "^(0|\([+-]\d\))\+(0|\([+-]\d\))$")>
+    <InlineData("Form70", "RadioButton2", "^(0|\([+-]\d\))-(0|\([+-]\d\))$")>
+    <InlineData("Form70", "RadioButton3", "^(0|\([+-]\d\))[+-](0|\([+-]\d\))$")>
+    <InlineData("Form70", "RadioButton4", "^  -?\d[+-]\d$")>
+    <InlineData("Form70", "RadioButton5", "^ \d×\d$")>
+    <InlineData("Form70", "RadioButton6", "^(0|\([+-]\d\))×(0|\([+-]\d\))$")>
+    <InlineData("Form71", "RadioButton1", "^(0|\([+-]\d\))[+-](0|\([+-]\d\))$")>
+    <InlineData("Form71", "RadioButton2", "^((0|\([+-]\d\))[+-](0|\([+-]\d\))|  -?\d[+-]\d)$")>
+    <InlineData("Form71", "RadioButton3", "^((0|\([+-]\d\))[+-×](0|\([+-]\d\))|  -?\d[+-]\d| \d×\d)$")>
+    Sub PatternDealsItsKindOfProblem(name As String, pattern As String, shape As String)
+        Run(Sub()
+                Dim d = Game(name)
+                d.Show()
+                Click(d, pattern)
+                For i = 1 To 30
+                    AnswerRight(d, Function() Solve(CallByName(d, "monst", CallType.Get)))
+                    Assert.Matches(shape, CStr(CallByName(d, "monst", CallType.Get)))
+                Next
+                Assert.Equal(30, Forms.Form61.RichTextBox1.Lines.Count(Function(l) l.EndsWith("○")))
+            End Sub)
+    End Sub
+
+    <Theory>
+    <InlineData("Form70", 100)>
+    <InlineData("Form71", 152)>
+    Sub RoundEndsAfterItsLastProblem(name As String, count As Integer)
+        Dim boxes = Run(Sub()
+                            Dim d = Game(name)
+                            d.Show()
+                            For i = 1 To count
+                                AnswerRight(d, Function() Solve(CallByName(d, "monst", CallType.Get)))
+                            Next
+                            Assert.Equal("問題数", d.Controls("Label4").Text)
+                            Assert.True(d.Controls("GroupBox1").Visible)
+                        End Sub)
+        Assert.Equal({count & "問になりました!", "リセットします。"}, boxes.Select(Function(b) Message(b)))
+    End Sub
 End Class
