@@ -25,6 +25,8 @@ Public Class Form66
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
+        ' Mono's preview leaves its own print controller on the document; this one prints.
+        PrintDocument1.PrintController = New Printing.StandardPrintController()
         PrintDocument1.Print()
     End Sub
 End Class

@@ -83,6 +83,9 @@ Public Class DrillTests
                 Assert.Equal("3×4", Forms.Form65.gdata(22))
                 Assert.Equal(12, Forms.Form65.gdatakai(22))
                 Assert.True(Forms.Form66.Visible)
+                ' The user looks at the preview for a second before printing.
+                Dim shown = Now
+                WaitUntil(Function() (Now - shown).TotalSeconds > 1)
                 Click(Forms.Form66, "Button1")
             End Sub)
         Dim clock = Diagnostics.Stopwatch.StartNew()
