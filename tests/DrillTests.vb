@@ -44,12 +44,14 @@ Public Class DrillTests
         Dim boxes = Run(Sub()
                             Dim d = Forms.Form65
                             d.Show()
-                            For n = 1 To 81
-                                Press(d, Keys.Escape)
-                                Assert.Equal($"{(n - 1) \ 9 + 1}×{(n - 1) Mod 9 + 1}", d.gdata(n))
-                                If n = 81 Then Assert.Equal("正答数：80", d.Label5.Text)
-                                Type(d, (((n - 1) \ 9 + 1) * ((n - 1) Mod 9 + 1)).ToString)
-                                Press(d, Keys.Enter)
+                            For i = 1 To 9
+                                For j = 1 To 9
+                                    Press(d, Keys.Escape)
+                                    Assert.Equal($"{i}×{j}", d.gdata(9 * (i - 1) + j))
+                                    If i * j = 81 Then Assert.Equal("正答数：80", d.Label5.Text)
+                                    Type(d, (i * j).ToString)
+                                    Press(d, Keys.Enter)
+                                Next
                             Next
                             Assert.Equal("問題数", d.Label4.Text)
                             Assert.Equal("", Forms.Form61.RichTextBox1.Text)
@@ -70,6 +72,7 @@ Public Class DrillTests
                 Assert.StartsWith("時間 00:00.", d.Label6.Text)
             End Sub)
     End Sub
+
     <Fact>
     Sub SheetPrintsTheProblemsThenTheAnswers()
         ' The printer stand-in (stubs/printer.sh) writes each print as a PDF file into ~/PDF.
