@@ -33,22 +33,21 @@ Public Class CardGameTests
             End Sub)
     End Sub
 
+    ' Adding: ♠7 ♡3 gives +4, ♠4 ♡4 gives 0, ♡5 ♡6 gives -11. Turning the right card: ♠7 ♡3 gives
+    ' +10, ♠4 ♠4 gives 0, ♡5 ♠6 gives -11.
     <Theory>
-    <InlineData("Form10", 4, 0, 11)>
-    <InlineData("Form11", 4, 0, 11)>
-    <InlineData("Form12", 4, 0, 11)>
-    <InlineData("Form20", 10, 0, 11)>
-    <InlineData("Form21", 10, 0, 11)>
-    <InlineData("Form22", 10, 0, 11)>
-    Sub ColourOrSignAndNumberFollowTheRule(name As String, plus As Integer, tie As Integer, minus As Integer)
+    <InlineData("Form10", 4, New Integer() {7, 16, 4, 17, 18, 19, 7, 16})>
+    <InlineData("Form11", 4, New Integer() {7, 16, 4, 17, 18, 19, 7, 16})>
+    <InlineData("Form12", 4, New Integer() {7, 16, 4, 17, 18, 19, 7, 16})>
+    <InlineData("Form20", 10, New Integer() {7, 16, 4, 4, 18, 6, 7, 16})>
+    <InlineData("Form21", 10, New Integer() {7, 16, 4, 4, 18, 6, 7, 16})>
+    <InlineData("Form22", 10, New Integer() {7, 16, 4, 4, 18, 6, 7, 16})>
+    Sub ColourOrSignAndNumberFollowTheRule(name As String, plus As Integer, deck As Integer())
         Run(Sub()
-                ' Adding: ♠7 ♡3 gives +4, ♠4 ♡4 gives 0, ♡5 ♡6 gives -11. Turning the right card:
-                ' ♠7 ♡3 gives +10, ♠4 ♠4 gives 0, ♡5 ♠6 gives -11.
-                Dim adds = name < "Form20"
-                Deal(Game(name), 7, 16, 4, If(adds, 17, 4), 18, If(adds, 19, 6), 7, 16)
+                Deal(Game(name), deck)
                 Dim g = Game(name)
                 g.Show()
-                For Each q In {({"Button2", plus}), ({"Button3", tie}), ({"Button1", minus}), ({"Button1", plus})}
+                For Each q In {({"Button2", plus}), ({"Button3", 0}), ({"Button1", 11}), ({"Button1", plus})}
                     Click(g, q(0))
                     Type(g, q(1).ToString)
                     Press(g, Keys.Enter)
@@ -86,25 +85,25 @@ Public Class CardGameTests
             End Sub)
     End Sub
 
+    ' With every card +1 the sum is 黒2 (＋2) and the turned difference is 白0 (なし0).
     <Theory>
-    <InlineData("Form10", "Form5")>
-    <InlineData("Form11", "Form6")>
-    <InlineData("Form12", "Form7")>
-    <InlineData("Form20", "Form27")>
-    <InlineData("Form21", "Form28")>
-    <InlineData("Form22", "Form29")>
-    Sub ReportEveryTenQuestionsAsksToGoOn(name As String, report As String)
+    <InlineData("Form10", "Form5", "Button2", "2")>
+    <InlineData("Form11", "Form6", "Button2", "2")>
+    <InlineData("Form12", "Form7", "Button2", "2")>
+    <InlineData("Form20", "Form27", "Button3", "0")>
+    <InlineData("Form21", "Form28", "Button3", "0")>
+    <InlineData("Form22", "Form29", "Button3", "0")>
+    Sub ReportEveryTenQuestionsAsksToGoOn(name As String, report As String, colour As String, right As String)
         Dim reports As New List(Of String)
         Dim g As Form = Nothing
         Run(Sub()
-                ' With every card +1 the sum is 黒2 (＋2) and the turned difference is 白0 (なし0).
                 Deal(Game(name), Enumerable.Repeat(1, 60).ToArray())
                 g = Game(name)
                 g.Show()
                 For i = 1 To 20
                     Press(g, Keys.Escape)
-                    Click(g, If(name < "Form20", "Button2", "Button3"))
-                    Type(g, If((i - 1) Mod 10 >= 7, "9", If(name < "Form20", "2", "0")))
+                    Click(g, colour)
+                    Type(g, If((i - 1) Mod 10 >= 7, "9", right))
                     Press(g, Keys.Enter)
                     If i = 10 Then Assert.True(g.Visible)
                 Next
