@@ -361,7 +361,7 @@ Public Class Form51
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Minutes and Seconds are components of Elapsed. Past 59 minutes the display wraps,
         ' because hours are not shown.
-        Label6.Text = "時間 " + sw.Elapsed.Minutes.ToString("00") + ":" + sw.Elapsed.Seconds.ToString("00") + "." + (sw.Elapsed.Milliseconds / 10).ToString("00")
+        Label6.Text = "時間 " + sw.Elapsed.Minutes.ToString("00") + ":" + sw.Elapsed.Seconds.ToString("00") + "." + (sw.Elapsed.Milliseconds \ 10).ToString("00")
         ' This is an exact text match, so TextBox3 must hold two-digit minutes and seconds, such
         ' as "01:30". The match lasts the whole second, so the label is rewritten on every tick
         ' during it.

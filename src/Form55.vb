@@ -475,7 +475,7 @@ Public Class Form55
         ' Milliseconds divided by 10 gives hundredths, so 340 ms shows as "34".
         Label6.Text = "時間 " + sw.Elapsed.Minutes.ToString("00") +
             ":" + sw.Elapsed.Seconds.ToString("00") +
-            "." + (sw.Elapsed.Milliseconds / 10.0).ToString("00")
+            "." + (sw.Elapsed.Milliseconds \ 10).ToString("00")
         ' This matches only the exact two-digit "mm:ss" form, so "1:30" never matches "01:30".
         ' Elapsed.Minutes runs 0 to 59. The check holds for a whole second of ticks, so the label
         ' is rewritten many times in that second.

@@ -179,7 +179,7 @@ Public Class Form65
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Shows hundredths, for example 1234 ms is 00:01.23.
-        Label6.Text = "時間 " & sw.Elapsed.Minutes.ToString("00") & ":" & sw.Elapsed.Seconds.ToString("00") & "." & (sw.Elapsed.Milliseconds / 10).ToString("00")
+        Label6.Text = "時間 " & sw.Elapsed.Minutes.ToString("00") & ":" & sw.Elapsed.Seconds.ToString("00") & "." & (sw.Elapsed.Milliseconds \ 10).ToString("00")
     End Sub
 
     Private Sub Form65_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -387,7 +387,7 @@ Public Class Form70
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Minutes and Seconds are TimeSpan components, so this total is right only for rounds
         ' under an hour.
-        Label6.Text = "時間 " + (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") + "." + (sw.Elapsed.Milliseconds / 10).ToString("00")
+        Label6.Text = "時間 " + (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") + "." + (sw.Elapsed.Milliseconds \ 10).ToString("00")
 
         ' Sweep angle of the clock face in degrees: 45 s of a 90 s limit gives 180. Start angle
         ' -90 begins the sweep at the top.

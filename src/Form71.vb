@@ -473,8 +473,8 @@ Public Class Form71
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
 
         ' Hours are dropped. Minutes are folded into a 3-digit seconds count, and hundredths come
-        ' from milliseconds / 10.
-        Label6.Text = "時間 " & (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") & "." & (sw.Elapsed.Milliseconds / 10).ToString("00")
+        ' from milliseconds \ 10.
+        Label6.Text = "時間 " & (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") & "." & (sw.Elapsed.Milliseconds \ 10).ToString("00")
         ' TextBox2 is read on every tick, so it must hold a positive whole number for the whole
         ' run. For example, 45 s out of 90 sweeps 180 degrees clockwise from the top.
         xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / Int32.Parse(TextBox2.Text))

@@ -73,6 +73,31 @@ Public Class DrillTests
             End Sub)
     End Sub
 
+    ''' <summary>A clock ticking at 995 to 999 ms shows .99, never three digits of hundredths.</summary>
+    <Theory>
+    <InlineData("Form51")>
+    <InlineData("Form55")>
+    <InlineData("Form58")>
+    <InlineData("Form65")>
+    <InlineData("Form70")>
+    <InlineData("Form71")>
+    Sub ClockShowsTwoDigitsOfHundredths(name As String)
+        Run(Sub()
+                Dim d = Game(name)
+                d.Show()
+                Press(d, Keys.Escape)
+                Dim hidden = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                Dim sw As Stopwatch = d.GetType().GetField("sw", hidden).GetValue(d)
+                Dim tick = d.GetType().GetMethod("Timer1_Tick", hidden)
+                Dim before As TimeSpan
+                Do
+                    before = sw.Elapsed
+                    If before.Milliseconds >= 995 Then tick.Invoke(d, {Nothing, EventArgs.Empty})
+                Loop Until before.Milliseconds >= 995 AndAlso sw.Elapsed.Seconds = before.Seconds
+                Assert.EndsWith(".99", d.Controls("Label6").Text)
+            End Sub)
+    End Sub
+
     <Fact>
     Sub SheetPrintsTheProblemsThenTheAnswers()
         ' The printer stand-in (stubs/printer.sh) writes each print as a PDF file into ~/PDF.
