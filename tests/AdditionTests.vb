@@ -46,7 +46,9 @@ Public Class AdditionTests
                 Press(g, Keys.Escape)
                 WaitUntil(Function() g.Controls("Label10").Text <> "の時の問題数と正答数を知らせる")
                 Assert.Equal("の問題数は1で，正答数は0です。", g.Controls("Label10").Text)
-                Assert.StartsWith("時間 00:01.", g.Controls("Label6").Text)
+                ' The tick that shows the notice sets the clock just before it reads the time again,
+                ' so the clock may still show the last hundredths of the second before.
+                Assert.Matches("^時間 00:0(0\.9\d|1\.\d\d)$", g.Controls("Label6").Text)
             End Sub)
     End Sub
 
