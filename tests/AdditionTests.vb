@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Form51, Form55 and Form58 add 2, 3 and 4 cards (♠ positive, ♡ negative) against the clock.
 ''' </summary>
+<Collection("Ui")>
 Public Class AdditionTests
     ' Deck values 1 to 13 are +1 to +13 (♠), 14 to 26 are -1 to -13 (♡).
     <Theory>

@@ -2,6 +2,7 @@
 ''' The six games of two cards: Form10, Form11 and Form12 add the cards; Form20, Form21 and Form22
 ''' turn the right card first. Button1 to Button3 pick red/minus, black/plus and white/none.
 ''' </summary>
+<Collection("Ui")>
 Public Class CardGameTests
     ' Deck values 1 to 13 are +1 to +13 (♠, black), 14 to 26 are -1 to -13 (♡, red).
     <Theory>

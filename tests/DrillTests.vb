@@ -5,6 +5,7 @@ Imports System.Text.RegularExpressions
 ''' The number drills: 九九 in order (Form65) with its printed sheet (Form66), and the signed number
 ''' drills of 100 (Form70) and 152 (Form71) problems.
 ''' </summary>
+<Collection("Ui")>
 Public Class DrillTests
     ''' <summary>Works out a problem of Form70 or Form71 such as "(-3)+(+5)", "  -3+5" or " 3×4".</summary>
     Private Shared Function Solve(problem As String) As Integer

@@ -1,6 +1,7 @@
 Imports System.Reflection
 Imports Microsoft.VisualBasic.ApplicationServices
 
+<Collection("Ui")>
 Public Class MenuTests
     <Fact>
     Sub StartShowsTheMenuThatOpensEveryGame()

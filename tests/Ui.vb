@@ -10,6 +10,7 @@ Imports System.Threading
 ''' </summary>
 Friend Module Ui
     Private host As Form
+    Private uiThread As Thread
     Private ReadOnly Hidden As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
 
     ''' <summary>The program's default form instances, which belong to the UI thread.</summary>
@@ -36,6 +37,7 @@ Friend Module Ui
             t.SetApartmentState(ApartmentState.STA)
             t.IsBackground = True
             t.Start()
+            uiThread = t
             ready.WaitOne()
         End If
         Dim modals As New List(Of Form)
@@ -63,6 +65,23 @@ Friend Module Ui
         If failure IsNot Nothing Then failure.Throw()
         Return modals
     End Function
+
+    ''' <summary>
+    ''' Closes every window, the hidden host too, and ends the UI thread's message loop, so that the
+    ''' test host does not have to shut down with a live Windows Forms thread.
+    ''' </summary>
+    Sub Finish()
+        If host Is Nothing Then Return
+        host.Invoke(Sub()
+                        For Each f In Application.OpenForms.Cast(Of Form).ToList()
+                            f.Close()
+                        Next
+                        host.Dispose()
+                        Application.ExitThread()
+                    End Sub)
+        uiThread.Join()
+        host = Nothing
+    End Sub
 
     ''' <summary>The message of a MessageBox, which Mono shows as a form of its own.</summary>
     Function Message(box As Form) As String
@@ -123,3 +142,16 @@ Friend Module Ui
         End Function
     End Class
 End Module
+
+''' <summary>
+''' The one collection of every test class. xunit disposes its fixture once, when all the tests
+''' are done, and that ends the UI thread.
+''' </summary>
+<CollectionDefinition("Ui")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of UiCollection), IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Finish()
+    End Sub
+End Class
