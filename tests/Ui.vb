@@ -27,6 +27,14 @@ Friend Module Ui
     ''' </summary>
     Function Run(action As Action, Optional answer As Action(Of Form) = Nothing) As List(Of Form)
         If host Is Nothing Then
+            ' GDI+ (libgdiplus) opens and closes a display of its own to read the dpi when it starts,
+            ' and Xvfb can drop a connection that comes right after another one closes; then WinForms
+            ' cannot open its display. So GDI+ starts first without a display, and takes 96 dpi.
+            Dim display = Environment.GetEnvironmentVariable("DISPLAY")
+            Environment.SetEnvironmentVariable("DISPLAY", Nothing)
+            Using New Bitmap(1, 1)
+            End Using
+            Environment.SetEnvironmentVariable("DISPLAY", display)
             Dim ready As New ManualResetEvent(False)
             Dim t As New Thread(Sub()
                                     host = New Form()
