@@ -36,24 +36,21 @@ Friend Module Ui
             End Using
             Environment.SetEnvironmentVariable("DISPLAY", display)
             Dim ready As New ManualResetEvent(False)
-            Dim t As New Thread(Sub()
-                                    host = New Form()
-                                    Dim handle = host.Handle
-                                    ready.Set()
-                                    Application.Run()
-                                End Sub)
-            t.SetApartmentState(ApartmentState.STA)
-            t.IsBackground = True
-            t.Start()
-            uiThread = t
+            uiThread = New Thread(Sub()
+                                      host = New Form()
+                                      Dim handle = host.Handle
+                                      ready.Set()
+                                      Application.Run()
+                                  End Sub)
+            uiThread.SetApartmentState(ApartmentState.STA)
+            uiThread.IsBackground = True
+            uiThread.Start()
             ready.WaitOne()
         End If
         Dim modals As New List(Of Form)
         Dim failure As ExceptionDispatchInfo = Nothing
         host.Invoke(Sub()
-                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot host).ToList()
-                            f.Close()
-                        Next
+                        CloseWindows()
                         Dim timer As New Windows.Forms.Timer With {.Interval = 50}
                         AddHandler timer.Tick, Sub()
                                                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso Not modals.Contains(x)).ToList()
@@ -81,14 +78,19 @@ Friend Module Ui
     Sub Finish()
         If host Is Nothing Then Return
         host.Invoke(Sub()
-                        For Each f In Application.OpenForms.Cast(Of Form).ToList()
-                            f.Close()
-                        Next
+                        CloseWindows()
                         host.Dispose()
                         Application.ExitThread()
                     End Sub)
         uiThread.Join()
         host = Nothing
+    End Sub
+
+    ''' <summary>Closes every open window but the hidden host; runs on the UI thread.</summary>
+    Private Sub CloseWindows()
+        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot host).ToList()
+            f.Close()
+        Next
     End Sub
 
     ''' <summary>The message of a MessageBox, which Mono shows as a form of its own.</summary>
