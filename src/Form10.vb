@@ -234,10 +234,11 @@ Public Class Form10
         If mchan = True And tchan = False Then TextBox1.Focus() Else Exit Sub
 
         If TextBox1.Text <> "" Then
+            Dim kaitosu As Integer
             ' kotairo is always one of the three colours, so answering with no colour chosen (via
             ' the 解答 button) is marked wrong. A negative entry never matches, because Abs(kota) is
-            ' never negative.
-            If Integer.Parse(TextBox1.Text) = Math.Abs(kota) And kotairo = iniro Then
+            ' never negative, and text that is not a whole number, such as "3-", is wrong too.
+            If Integer.TryParse(TextBox1.Text, kaitosu) AndAlso kaitosu = Math.Abs(kota) And kotairo = iniro Then
                 g.DrawString("○", fnt, Brushes.Red, -23, 5)
                 maru = "○"
                 okkota += 1
@@ -276,8 +277,8 @@ Public Class Form10
         If mondaisu Mod 10 = 0 Then
             Form5.Close()
             ' The blue component drops by 10 with each report: 200 at question 10, 190 at question
-            ' 20.
-            Form5.BackColor = Color.FromArgb(250, 250, 210 - mondaisu)
+            ' 20, and 0 from question 210 on.
+            Form5.BackColor = Color.FromArgb(250, 250, Math.Max(210 - mondaisu, 0))
             Form5.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" + CStr(Math.Round(CDbl((okkota * 100) / mondaisu), 1, MidpointRounding.AwayFromZero)) + "％です。"
             Form5.Label2.Text = "続けますか？"
             Form5.StartPosition = FormStartPosition.CenterScreen

@@ -214,9 +214,10 @@ Public Class Form11
         End If
 
         If TextBox1.Text <> "" Then
+            Dim kaitosu As Integer
             ' Both the number and the colour must match, and the number is compared with
-            ' Abs(kota).
-            If Integer.Parse(TextBox1.Text) = Math.Abs(kota) And kotairo = iniro Then
+            ' Abs(kota). Text that is not a whole number, such as "3-", is wrong.
+            If Integer.TryParse(TextBox1.Text, kaitosu) AndAlso kaitosu = Math.Abs(kota) And kotairo = iniro Then
                 g.DrawString("○", fnt, Brushes.Red, -23, 5)
                 maru = "○"
                 okkota = okkota + 1
@@ -248,7 +249,8 @@ Public Class Form11
         ' right out of 10 shows 70.
         If mondaisu Mod 10 = 0 Then
             Form6.Close()
-            Form6.BackColor = Color.FromArgb(255, 255, 210 - mondaisu)
+            ' Blue drops by 10 with each report, down to 0 from question 210 on.
+            Form6.BackColor = Color.FromArgb(255, 255, Math.Max(210 - mondaisu, 0))
             Form6.Label1.Text = "問題" & mondaisu.ToString() & "問中の正答数" & okkota.ToString() & "で,正答率" & Math.Round(okkota * 100 / mondaisu, 1, MidpointRounding.AwayFromZero) & "％です。"
             Form6.Label2.Text = "続けますか？"
             Form6.StartPosition = FormStartPosition.CenterScreen

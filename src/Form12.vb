@@ -417,8 +417,8 @@ Public Class Form12
         If mondaisu Mod 10 = 0 Then
             Form7.Close()
             ' Red and green are 205, 230 or 255 each (Next(-1, 2) gives -1, 0 or 1). Blue falls by
-            ' 10 per summary: 240 at 10 questions, 200 at 50.
-            Form7.BackColor = Color.FromArgb(230 + rnd.Next(-1, 2) * 25, 230 + rnd.Next(-1, 2) * 25, 250 - mondaisu)
+            ' 10 per summary: 240 at 10 questions, 200 at 50, and 0 from 250 on.
+            Form7.BackColor = Color.FromArgb(230 + rnd.Next(-1, 2) * 25, 230 + rnd.Next(-1, 2) * 25, Math.Max(250 - mondaisu, 0))
             ' Percent is rounded to one decimal, e.g. 23 of 30 gives 76.7.
             Form7.Label1.Text = "問題" & mondaisu.ToString & "問中の正答数" & okkota.ToString & "で,正答率" & Math.Round(CDbl(okkota * 100) / CDbl(mondaisu), 1, MidpointRounding.AwayFromZero) & "％です。"
 

@@ -367,9 +367,11 @@ Public Class Form20
         End If
 
         If TextBox1.Text <> "" Then
+            Dim kaitosu As Integer
             ' Both the number and the colour must match. The number is compared with the absolute
-            ' value because kota is negative when red wins.
-            If Integer.Parse(TextBox1.Text) = Abs(kota) And kotairo = iniro Then
+            ' value because kota is negative when red wins. Text that is not a whole number, such
+            ' as "3-", is wrong.
+            If Integer.TryParse(TextBox1.Text, kaitosu) AndAlso kaitosu = Abs(kota) And kotairo = iniro Then
                 g.DrawString("○", fnt, Brushes.Red, -23, 5)
                 maru = "○"
                 okkota = okkota + 1
@@ -412,8 +414,8 @@ Public Class Form20
             ' first. The dialog then blocks until the user closes it.
             Form27.Close()
             ' Red and green are each 215, 230 or 245. Blue drops by 10 with each report, for
-            ' example 240 at 10 questions and 230 at 20.
-            Form27.BackColor = Color.FromArgb((230 + rnd.Next(-1, 2) * 15), (230 + rnd.Next(-1, 2) * 15), (250 - mondaisu))
+            ' example 240 at 10 questions and 230 at 20, and is 0 from 250 questions on.
+            Form27.BackColor = Color.FromArgb((230 + rnd.Next(-1, 2) * 15), (230 + rnd.Next(-1, 2) * 15), Max(250 - mondaisu, 0))
             Form27.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" &
                 (Math.Round((okkota * 100) / mondaisu, 1, MidpointRounding.AwayFromZero)) & "％です。"
             Form27.Label2.Text = "続けますか？"

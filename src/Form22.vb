@@ -374,7 +374,8 @@ Public Class Form22
         ' answer.
         If mondaisu Mod 10 = 0 Then
             Form29.Close()
-            Form29.BackColor = Color.FromArgb(250 - rnd.Next(0, 6) * 10, 250 - rnd.Next(0, 6) * 10, 250 - mondaisu)
+            ' Blue drops by 10 with each report, down to 0 from question 250 on.
+            Form29.BackColor = Color.FromArgb(250 - rnd.Next(0, 6) * 10, 250 - rnd.Next(0, 6) * 10, Math.Max(250 - mondaisu, 0))
             ' Dividing with / gives a Double. For example, 13 right out of 20 gives 65 and 7 out
             ' of 30 gives 23.3.
             Form29.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" & Math.Round((okkota * 100) / mondaisu, 1, MidpointRounding.AwayFromZero) & "％です。"

@@ -35,7 +35,7 @@ Public Class CardGameTests
     End Sub
 
     ' Adding: ♠7 ♡3 gives +4, ♠4 ♡4 gives 0, ♡5 ♡6 gives -11. Turning the right card: ♠7 ♡3 gives
-    ' +10, ♠4 ♠4 gives 0, ♡5 ♠6 gives -11.
+    ' +10, ♠4 ♠4 gives 0, ♡5 ♠6 gives -11. An answer with a sign after the digit is wrong.
     <Theory>
     <InlineData("Form10", 4, New Integer() {7, 16, 4, 17, 18, 19, 7, 16})>
     <InlineData("Form11", 4, New Integer() {7, 16, 4, 17, 18, 19, 7, 16})>
@@ -48,13 +48,13 @@ Public Class CardGameTests
                 Deal(Game(name), deck)
                 Dim g = Game(name)
                 g.Show()
-                For Each q In {({"Button2", plus}), ({"Button3", 0}), ({"Button1", 11}), ({"Button1", plus})}
+                For Each q In {({"Button2", plus}), ({"Button3", 0}), ({"Button1", 11}), ({"Button1", plus}), ({"Button2", "1-"})}
                     Click(g, q(0))
                     Type(g, q(1).ToString)
                     Press(g, Keys.Enter)
                     Press(g, Keys.Escape)
                 Next
-                Assert.Equal({"○", "○", "○", "×"}, Forms.Form2.RichTextBox1.Lines.Take(4).Select(Function(l) l.Substring(l.Length - 1)))
+                Assert.Equal({"○", "○", "○", "×", "×"}, Forms.Form2.RichTextBox1.Lines.Take(5).Select(Function(l) l.Substring(l.Length - 1)))
             End Sub)
     End Sub
 
@@ -86,7 +86,8 @@ Public Class CardGameTests
             End Sub)
     End Sub
 
-    ' With every card +1 the sum is 黒2 (＋2) and the turned difference is 白0 (なし0).
+    ' With every card +1 the sum is 黒2 (＋2) and the turned difference is 白0 (なし0). The report's
+    ' colour darkens with each report, and the game goes on past question 250.
     <Theory>
     <InlineData("Form10", "Form5", "Button2", "2")>
     <InlineData("Form11", "Form6", "Button2", "2")>
@@ -98,22 +99,23 @@ Public Class CardGameTests
         Dim reports As New List(Of String)
         Dim g As Form = Nothing
         Run(Sub()
-                Deal(Game(name), Enumerable.Repeat(1, 60).ToArray())
+                Deal(Game(name), Enumerable.Repeat(1, 600).ToArray())
                 g = Game(name)
                 g.Show()
-                For i = 1 To 20
+                For i = 1 To 260
                     Press(g, Keys.Escape)
                     Click(g, colour)
                     Type(g, If((i - 1) Mod 10 >= 7, "9", right))
                     Press(g, Keys.Enter)
-                    If i = 10 Then Assert.True(g.Visible)
+                    If i = 250 Then Assert.True(g.Visible)
                 Next
             End Sub, Sub(f)
                          Assert.Equal(report, f.Name)
                          reports.Add(f.Controls("Label1").Text & f.Controls("Label2").Text)
-                         Click(f, If(reports.Count = 1, "Button1", "Button2"))
+                         Click(f, If(reports.Count < 26, "Button1", "Button2"))
                      End Sub)
-        Assert.Equal({"問題10問中の正答数7で,正答率70％です。続けますか？", "問題20問中の正答数14で,正答率70％です。続けますか？"}, reports)
+        Assert.Equal(26, reports.Count)
+        Assert.Equal({"問題10問中の正答数7で,正答率70％です。続けますか？", "問題20問中の正答数14で,正答率70％です。続けますか？", "問題260問中の正答数182で,正答率70％です。続けますか？"}, {reports(0), reports(1), reports(25)})
         Assert.True(g.IsDisposed)
     End Sub
 End Class
