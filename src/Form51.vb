@@ -266,7 +266,7 @@ Public Class Form51
     End Sub
 
     Sub Kaitou()
-        Dim ia As Integer
+        Dim ia, kaitouti, mokuhyou As Integer
         Dim maruhikumaru As String = ""
         ' After a correct answer, the answer button draws the next question instead of marking
         ' again. Enter cannot do this, because the key handler ignores Enter on an empty box.
@@ -276,14 +276,18 @@ Public Class Form51
         Else
 
 
-            ' An empty box or a lone sign is not parsed. Focus simply returns for more input.
-            If TextBox1.Text = "" Then
+            ' An empty box, text that is not a whole number (a lone sign, "3-"), or an answer
+            ' before the first question since load or reset is not marked. Focus simply returns
+            ' for more input.
+            If TextBox1.Text = "" Or mondaisu = 0 Then
                 TextBox1.Focus()
             Else
-                If TextBox1.Text = "+" Or TextBox1.Text = "-" Then
+                If Not Int32.TryParse(TextBox1.Text, kaitouti) Then
                     TextBox1.Focus()
                 Else
                     If Not TextBox1.Text = "" Then
+                        ' A retry wipes the mark of the last try first.
+                        g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
                         If Int32.Parse(TextBox1.Text) = kota Then
                             g.DrawString("○", fnt, Brushes.Red, -23, +5)
                             maru = "○"
@@ -311,8 +315,9 @@ Public Class Form51
                     TextBox1.Text = ""
 
                     ' This runs after every marked answer. Once the target is reached, the
-                    ' condition stays true on later answers until reset.
-                    If seitousu >= Int32.Parse(TextBox2.Text) Then
+                    ' condition stays true on later answers until reset. A blank target is never
+                    ' reached.
+                    If Int32.TryParse(TextBox2.Text, mokuhyou) AndAlso seitousu >= mokuhyou Then
                         sw.Stop()
                         Timer1.Enabled = False
                         Label6.ForeColor = Color.Red

@@ -376,7 +376,8 @@ Public Class Form55
             Mondai()
             Return
         End If
-        If TextBox1.Text = "" Then
+        ' An answer before the first question since load or reset is not marked.
+        If TextBox1.Text = "" Or mondaisu = 0 Then
             TextBox1.Focus()
             Return
         End If
@@ -396,6 +397,8 @@ Public Class Form55
 
         Else
 
+            ' A retry wipes the mark of the last try first.
+            g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
             ' The text already passed TryParse above, so this parse cannot fail.
             If Integer.Parse(TextBox1.Text) = kota Then
                 ' The x offset of -23 pulls the 120-point glyph into the 170-pixel box.

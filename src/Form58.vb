@@ -289,7 +289,7 @@ Public Class Form58
     ''' </summary>
     Sub Kaitou()
 
-        Dim k As Integer
+        Dim k, kaitouti, mokuhyou As Integer
         Dim s As String
 
         ' After a correct answer, the next Enter or 解答 click deals a new problem instead of
@@ -298,13 +298,14 @@ Public Class Form58
             chan = True : Mondai() : Exit Sub
         End If
 
-        If TextBox1.Text = "" Then
+        ' An answer before the first problem since load or reset is not marked.
+        If TextBox1.Text = "" Or mondaisu = 0 Then
             TextBox1.Focus() : Exit Sub
         End If
 
-        ' A lone sign passes the key filter but is not a number, so it is turned away before
-        ' Integer.Parse.
-        If TextBox1.Text = "+" Or TextBox1.Text = "-" Then
+        ' A lone sign, a sign after a digit or too many digits pass the key filter but are not a
+        ' whole number, so they are turned away before Integer.Parse.
+        If Not Integer.TryParse(TextBox1.Text, kaitouti) Then
             TextBox1.Focus() : Exit Sub
         End If
 
@@ -312,6 +313,8 @@ Public Class Form58
             Exit Sub
         End If
 
+        ' A retry wipes the mark of the last try first.
+        g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
         If Integer.Parse(TextBox1.Text) = kota Then
             g.DrawString("○", fnt, Brushes.Red, -23, 5)
             maru = "○"
@@ -339,8 +342,8 @@ Public Class Form58
         TextBox1.Text = ""
 
         ' The check uses >=, so once the target is reached the message shows again on every later
-        ' correct answer.
-        If seitousu >= Integer.Parse(TextBox2.Text) Then
+        ' correct answer. A blank target is never reached.
+        If Integer.TryParse(TextBox2.Text, mokuhyou) AndAlso seitousu >= mokuhyou Then
             sw.Stop()
             Timer1.Enabled = False
             Label6.ForeColor = Color.Red
@@ -407,7 +410,7 @@ Public Class Form58
     End Sub
 
     Private Sub TextBox2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox2.KeyPress
-        ' Allows digits and Backspace only, because the target is read with Integer.Parse.
+        ' Allows digits and Backspace only, because the target is read as a whole number.
         If (e.KeyChar < "0"c OrElse "9"c < e.KeyChar) _
     AndAlso e.KeyChar <> ControlChars.Back Then
             e.Handled = True

@@ -119,21 +119,24 @@ Public Class Form65
     ''' moves on to the next question.
     ''' </summary>
     Sub Kaitou()
-        Dim numn As Integer
+        Dim numn, kaitouti As Integer
         Dim sbk As String = ""
 
         If chanok = True Then
             chan = True : Mondai()
         Else
-            If TextBox1.Text = "" Then
+            ' An answer before the first question since load or reset is not marked.
+            If TextBox1.Text = "" Or mondaisu = 0 Then
                 TextBox1.Focus()
             Else
-                ' A lone sign is not a number and cannot be parsed, so it is treated like an empty
-                ' box.
-                If TextBox1.Text = "+" Or TextBox1.Text = "-" Then
+                ' Text that is not a whole number (a lone sign, "3-", too many digits) cannot be
+                ' parsed, so it is treated like an empty box.
+                If Not Integer.TryParse(TextBox1.Text, kaitouti) Then
                     TextBox1.Focus()
                 Else
                     If TextBox1.Text <> "" Then
+                        ' A retry wipes the mark of the last try first.
+                        g.FillRectangle(Brushes.White, 0, 0, 170, 170)
                         If Integer.Parse(TextBox1.Text) = kota Then
                             g.DrawString("○", fntk, Brushes.Red, -23, 5)
                             maru = "○" : seitousu = seitousu + 1

@@ -322,21 +322,24 @@ Public Class Form70
         Kaitou()
     End Sub
     Public Sub Kaitou()
-        Dim bla As Integer
+        Dim bla, kaitouti As Integer
 
         Dim spc As String = ""
         If chanok = True Then
             chan = True
             Mondai()
         Else
-            ' A lone sign cannot be parsed, so it is ignored like empty input. KeyPress already
-            ' limits input to digits, signs and backspace.
-            If TextBox1.Text = "" Then
+            ' Text that is not a whole number (a lone sign, "3-", too many digits) cannot be
+            ' parsed, so it is ignored like empty input, and so is an answer before the first
+            ' problem of a round. KeyPress already limits input to digits, signs and backspace.
+            If TextBox1.Text = "" Or mondaisu = 0 Then
                 TextBox1.Focus()
-            ElseIf TextBox1.Text = "+" Or TextBox1.Text = "-" Then
+            ElseIf Not Integer.TryParse(TextBox1.Text, kaitouti) Then
                 TextBox1.Focus()
             Else
                 If TextBox1.Text <> "" Then
+                    ' A retry wipes the mark of the last try first.
+                    g.FillRectangle(Brushes.White, 0, 0, 170, 170)
 
                     ' A correct answer sets chanok, so the next Kaitou call moves on instead of
                     ' grading again. A wrong one only sets chan, which leaves the same problem
@@ -390,16 +393,17 @@ Public Class Form70
         Label6.Text = "時間 " + (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") + "." + (sw.Elapsed.Milliseconds \ 10).ToString("00")
 
         ' Sweep angle of the clock face in degrees: 45 s of a 90 s limit gives 180. Start angle
-        ' -90 begins the sweep at the top.
-        xx = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / Integer.Parse(TextBox2.Text)
+        ' -90 begins the sweep at the top. With no limit, or a limit of 0, the face stays blank.
+        Dim seigen As Integer
+        If Integer.TryParse(TextBox2.Text, seigen) AndAlso seigen > 0 Then xx = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else xx = 0
 
         g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
 
         PictureBox3.Image = img2
 
-        ' Time-up fires when the whole elapsed seconds, as text, equal the limit text. This is
-        ' checked on every 10 ms tick.
-        If (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString = TextBox2.Text Then
+        ' Time-up fires when the whole elapsed seconds equal the limit, so "090" is 90 s and a
+        ' blank limit never times up. This is checked on every 10 ms tick.
+        If Integer.TryParse(TextBox2.Text, seigen) AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then
             sw.Stop()
             Timer1.Enabled = False
             Label6.Text = "時間 " + TextBox2.Text + "秒"
@@ -409,6 +413,7 @@ Public Class Form70
             g2.DrawString("Time Up", fnts, Brushes.Blue, 0, 60)
             PictureBox3.Image = img2
             MessageBox.Show("時間が" + TextBox2.Text + "秒に達しました!" & vbCr & vbCr & "リセットします。")
+            Restart()
         End If
     End Sub
     ''' <summary>

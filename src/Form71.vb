@@ -390,7 +390,7 @@ Public Class Form71
     ''' Checks the typed answer against kota, logs the attempt, and ends the run after problem 152.
     ''' </summary>
     Public Sub Kaitou()
-        Dim iii As Integer
+        Dim iii, kaitouti As Integer
         Dim spw As String = ""
         ' Once a problem is answered correctly, pressing answer again moves on to a new problem.
         If chanok = True Then
@@ -399,16 +399,20 @@ Public Class Form71
 
         Else
 
-            If TextBox1.Text = "" Then
+            ' An answer before the first problem of a round is ignored.
+            If TextBox1.Text = "" Or mondaisu = 0 Then
                 TextBox1.Focus()
 
             Else
-                ' A lone sign cannot be parsed as a number, so it is ignored.
-                If TextBox1.Text = "+" Or TextBox1.Text = "-" Then
+                ' Text that is not a whole number (a lone sign, "3-", too many digits) cannot be
+                ' parsed as a number, so it is ignored.
+                If Not Int32.TryParse(TextBox1.Text, kaitouti) Then
                     TextBox1.Focus()
 
                 Else
                     If TextBox1.Text <> "" Then
+                        ' A retry wipes the mark of the last try first.
+                        g.FillRectangle(Brushes.White, 0, 0, 170, 170)
                         If Int32.Parse(TextBox1.Text) = kota Then
                             g.DrawString("○", fntk, Brushes.Red, -23, 5)
                             maru = "○"
@@ -475,14 +479,15 @@ Public Class Form71
         ' Hours are dropped. Minutes are folded into a 3-digit seconds count, and hundredths come
         ' from milliseconds \ 10.
         Label6.Text = "時間 " & (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString("000") & "." & (sw.Elapsed.Milliseconds \ 10).ToString("00")
-        ' TextBox2 is read on every tick, so it must hold a positive whole number for the whole
-        ' run. For example, 45 s out of 90 sweeps 180 degrees clockwise from the top.
-        xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / Int32.Parse(TextBox2.Text))
+        ' TextBox2 is read on every tick. For example, 45 s out of 90 sweeps 180 degrees clockwise
+        ' from the top. With no limit, or a limit of 0, the face stays blank.
+        Dim seigen As Integer
+        If Int32.TryParse(TextBox2.Text, seigen) AndAlso seigen > 0 Then xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else xx = 0
         g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
         PictureBox3.Image = img2
-        ' The match is textual, so the limit must be written without leading zeros. The 10 ms tick
-        ' means every whole second is seen.
-        If (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds).ToString = TextBox2.Text Then ' 制限時間に達したとき
+        ' The limit is compared as a number, so "090" is 90 s, and a blank limit never times up.
+        ' The 10 ms tick means every whole second is seen.
+        If Int32.TryParse(TextBox2.Text, seigen) AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then ' 制限時間に達したとき
             sw.Stop()
             Timer1.Enabled = False
             Label6.Text = "時間 " & TextBox2.Text & "秒"
@@ -491,6 +496,7 @@ Public Class Form71
             g2.DrawString("Time Up", fnts, Brushes.Blue, 0, 60)
             PictureBox3.Image = img2
             MessageBox.Show("時間が" & TextBox2.Text & "秒に達しました!" & vbCr & vbCr & "リセットします。")
+            Restart()
 
         End If
     End Sub

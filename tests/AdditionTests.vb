@@ -14,11 +14,18 @@ Public Class AdditionTests
                             Forms.Form1.Show()
                             Click(Forms.Form1, "Button" & menuButton)
                             Dim g = Game(name)
-                            g.Controls("TextBox2").Text = "2"
+                            ' With no target yet, an answer is marked and the clock runs on.
+                            g.Controls("TextBox2").Text = ""
                             Press(g, Keys.Escape)
+                            ' A sign after the digit is not a number, so Enter leaves it unmarked.
+                            Type(g, "2-")
+                            Press(g, Keys.Enter)
+                            Assert.Equal("", Forms.Form52.RichTextBox1.Text)
+                            g.Controls("TextBox1").Text = ""
                             Type(g, line.Substring(line.IndexOf("=") + 2, 1))
                             Press(g, Keys.F1)
                             Press(g, Keys.Enter)
+                            g.Controls("TextBox2").Text = "2"
                             Press(g, Keys.Escape)
                             Type(g, "9")
                             Press(g, Keys.Enter)

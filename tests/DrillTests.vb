@@ -30,6 +30,10 @@ Public Class DrillTests
                 Assert.True(Forms.Form61.Visible)
                 AnswerRight(d, Function() 1)
                 Click(d, "Button2")
+                ' A sign after the digit is not a number, so Enter leaves it unmarked.
+                Type(d, "2+")
+                Press(d, Keys.Enter)
+                d.TextBox1.Text = ""
                 Type(d, "3")
                 Press(d, Keys.Enter)
                 Assert.Equal({"1×1=1            ○", "1×2=3            ×"}, Forms.Form61.RichTextBox1.Lines.Take(2))
@@ -136,15 +140,32 @@ Public Class DrillTests
     <InlineData(11, "Form70")>
     <InlineData(12, "Form71")>
     Sub SignedDrillFromTheMenuMarksAnswersUntilTimeUp(menuButton As Integer, name As String)
+        Dim clockAtTimeUp As String = Nothing
+        Dim d As Form = Nothing
         Dim boxes = Run(Sub()
                             Forms.Form1.Show()
                             Click(Forms.Form1, "Button" & menuButton)
-                            Dim d = Game(name)
+                            d = Game(name)
                             Assert.True(Forms.Form61.Visible)
-                            d.Controls("TextBox2").Text = "1"
+                            ' An answer before the first problem is not marked.
+                            Type(d, "0")
+                            Press(d, Keys.Enter)
+                            Assert.Equal("", Forms.Form61.RichTextBox1.Text)
+                            Assert.Equal("正答数", d.Controls("Label5").Text)
+                            d.Controls("TextBox1").Text = ""
+                            ' With no time limit the clock runs on.
+                            d.Controls("TextBox2").Text = ""
                             Press(d, Keys.Escape)
+                            WaitUntil(Function() d.Controls("Label6").Text Like "時間 000.[1-9]#")
+                            Assert.Matches("^時間 000\.[1-9]\d$", d.Controls("Label6").Text)
+                            d.Controls("TextBox2").Text = "1"
                             Dim problem As String = CallByName(d, "monst", CallType.Get)
                             Dim answer = Solve(problem)
+                            ' A sign after the digit is not a number, so Enter leaves it unmarked.
+                            Type(d, "1-")
+                            Press(d, Keys.Enter)
+                            Assert.Equal("", Forms.Form61.RichTextBox1.Text)
+                            d.Controls("TextBox1").Text = ""
                             Type(d, Math.Abs(answer).ToString)
                             Press(d, Keys.F1)
                             Assert.Equal("-" & Math.Abs(answer), d.Controls("TextBox1").Text)
@@ -156,10 +177,16 @@ Public Class DrillTests
                             Dim log = Forms.Form61.RichTextBox1.Lines
                             Assert.Matches("^" & Regex.Escape(problem & "=" & answer) & " *○$", log(0))
                             Assert.Matches("=99 *×$", log(1))
-                            WaitUntil(Function() d.Controls("Label6").Text = "時間 1秒")
-                            Assert.Equal("時間 1秒", d.Controls("Label6").Text)
-                        End Sub)
+                            ' Time-up resets the round: a new log, and the pattern can be chosen.
+                            WaitUntil(Function() d.Controls("GroupBox1").Visible)
+                            Assert.Equal("問題数", d.Controls("Label4").Text)
+                            Assert.Equal("", Forms.Form61.RichTextBox1.Text)
+                        End Sub, Sub(f)
+                                     clockAtTimeUp = d.Controls("Label6").Text
+                                     f.Close()
+                                 End Sub)
         Assert.Equal("時間が1秒に達しました!" & vbCr & vbCr & "リセットします。", Message(boxes.Single()))
+        Assert.Equal("時間 1秒", clockAtTimeUp)
     End Sub
 
     ' The problem shapes: "(-3)+(+5)", "0-(+2)", "  -3+5", " 3×4" and "(-3)×0".
