@@ -288,7 +288,7 @@ Public Class Form51
                     If Not TextBox1.Text = "" Then
                         ' A retry wipes the mark of the last try first.
                         g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
-                        If Int32.Parse(TextBox1.Text) = kota Then
+                        If kaitouti = kota Then
                             g.DrawString("○", fnt, Brushes.Red, -23, +5)
                             maru = "○"
                             seitousu = seitousu + 1

@@ -399,8 +399,8 @@ Public Class Form55
 
             ' A retry wipes the mark of the last try first.
             g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
-            ' The text already passed TryParse above, so this parse cannot fail.
-            If Integer.Parse(TextBox1.Text) = kota Then
+            ' kaitouti holds the text that passed TryParse above.
+            If kaitouti = kota Then
                 ' The x offset of -23 pulls the 120-point glyph into the 170-pixel box.
                 g.DrawString("○", fnt, Brushes.Red, -23, 5)
                 maru = "○"

@@ -304,7 +304,7 @@ Public Class Form58
         End If
 
         ' A lone sign, a sign after a digit or too many digits pass the key filter but are not a
-        ' whole number, so they are turned away before Integer.Parse.
+        ' whole number, so they are turned away before marking.
         If Not Integer.TryParse(TextBox1.Text, kaitouti) Then
             TextBox1.Focus() : Exit Sub
         End If
@@ -315,7 +315,7 @@ Public Class Form58
 
         ' A retry wipes the mark of the last try first.
         g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
-        If Integer.Parse(TextBox1.Text) = kota Then
+        If kaitouti = kota Then
             g.DrawString("○", fnt, Brushes.Red, -23, 5)
             maru = "○"
             seitousu = seitousu + 1 : Label5.Text = "正答数：" + seitousu.ToString

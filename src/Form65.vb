@@ -137,7 +137,7 @@ Public Class Form65
                     If TextBox1.Text <> "" Then
                         ' A retry wipes the mark of the last try first.
                         g.FillRectangle(Brushes.White, 0, 0, 170, 170)
-                        If Integer.Parse(TextBox1.Text) = kota Then
+                        If kaitouti = kota Then
                             g.DrawString("○", fntk, Brushes.Red, -23, 5)
                             maru = "○" : seitousu = seitousu + 1
                             Label5.Text = ("正答数：" & seitousu.ToString)

@@ -344,7 +344,7 @@ Public Class Form70
                     ' A correct answer sets chanok, so the next Kaitou call moves on instead of
                     ' grading again. A wrong one only sets chan, which leaves the same problem
                     ' open to retries (each one logged) or to Esc/Button1.
-                    If Integer.Parse(TextBox1.Text) = kota Then
+                    If kaitouti = kota Then
                         g.DrawString("○", fntk, Brushes.Red, 0 - 23, 5)
                         maru = "○"
                         seitousu += 1
@@ -395,7 +395,8 @@ Public Class Form70
         ' Sweep angle of the clock face in degrees: 45 s of a 90 s limit gives 180. Start angle
         ' -90 begins the sweep at the top. With no limit, or a limit of 0, the face stays blank.
         Dim seigen As Integer
-        If Integer.TryParse(TextBox2.Text, seigen) AndAlso seigen > 0 Then xx = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else xx = 0
+        Dim seigenari As Boolean = Integer.TryParse(TextBox2.Text, seigen)
+        If seigenari AndAlso seigen > 0 Then xx = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else xx = 0
 
         g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
 
@@ -403,7 +404,7 @@ Public Class Form70
 
         ' Time-up fires when the whole elapsed seconds equal the limit, so "090" is 90 s and a
         ' blank limit never times up. This is checked on every 10 ms tick.
-        If Integer.TryParse(TextBox2.Text, seigen) AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then
+        If seigenari AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then
             sw.Stop()
             Timer1.Enabled = False
             Label6.Text = "時間 " + TextBox2.Text + "秒"

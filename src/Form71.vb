@@ -413,7 +413,7 @@ Public Class Form71
                     If TextBox1.Text <> "" Then
                         ' A retry wipes the mark of the last try first.
                         g.FillRectangle(Brushes.White, 0, 0, 170, 170)
-                        If Int32.Parse(TextBox1.Text) = kota Then
+                        If kaitouti = kota Then
                             g.DrawString("○", fntk, Brushes.Red, -23, 5)
                             maru = "○"
                             seitousu = seitousu + 1
@@ -482,12 +482,13 @@ Public Class Form71
         ' TextBox2 is read on every tick. For example, 45 s out of 90 sweeps 180 degrees clockwise
         ' from the top. With no limit, or a limit of 0, the face stays blank.
         Dim seigen As Integer
-        If Int32.TryParse(TextBox2.Text, seigen) AndAlso seigen > 0 Then xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else xx = 0
+        Dim seigenari As Boolean = Int32.TryParse(TextBox2.Text, seigen)
+        If seigenari AndAlso seigen > 0 Then xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else xx = 0
         g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
         PictureBox3.Image = img2
         ' The limit is compared as a number, so "090" is 90 s, and a blank limit never times up.
         ' The 10 ms tick means every whole second is seen.
-        If Int32.TryParse(TextBox2.Text, seigen) AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then ' 制限時間に達したとき
+        If seigenari AndAlso sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds = seigen Then ' 制限時間に達したとき
             sw.Stop()
             Timer1.Enabled = False
             Label6.Text = "時間 " & TextBox2.Text & "秒"

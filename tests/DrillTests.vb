@@ -156,8 +156,9 @@ Public Class DrillTests
                             ' With no time limit the clock runs on.
                             d.Controls("TextBox2").Text = ""
                             Press(d, Keys.Escape)
-                            WaitUntil(Function() d.Controls("Label6").Text Like "時間 000.[1-9]#")
-                            Assert.Matches("^時間 000\.[1-9]\d$", d.Controls("Label6").Text)
+                            Dim running = "^時間 000\.[1-9]\d$"
+                            WaitUntil(Function() Regex.IsMatch(d.Controls("Label6").Text, running))
+                            Assert.Matches(running, d.Controls("Label6").Text)
                             d.Controls("TextBox2").Text = "1"
                             Dim problem As String = CallByName(d, "monst", CallType.Get)
                             Dim answer = Solve(problem)
