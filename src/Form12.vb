@@ -444,7 +444,7 @@ Public Class Form12
 
     End Sub
 
-    Private Sub Form11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form12_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Form2.Close()
         Form2.Show()

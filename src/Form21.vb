@@ -393,7 +393,7 @@ Public Class Form21
         End If
     End Sub
 
-    Private Sub Form11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form21_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The log window is reopened and pinned to the top-left corner before the first problem
         ' writes to it.
         Form2.Close()

@@ -402,7 +402,7 @@ Public Class Form22
     ''' <summary>
     ''' The state flags must be set before Mondai, or Mondai exits without dealing.
     ''' </summary>
-    Private Sub Form11_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form22_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Form2.Close()
         Form2.Show()
         Form2.Top = 0

@@ -421,7 +421,7 @@ Public Class Form70
     ''' Sets the start state for the first round: a fresh log window, an empty problem history and a
     ''' blank clock face.
     ''' </summary>
-    Private Sub Form60_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form70_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Form61.Close()
         Form61.Show()
         Form61.Top = 0

@@ -502,7 +502,7 @@ Public Class Form71
         End If
     End Sub
 
-    Private Sub Form60_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Form71_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Form61.Close()
         Form61.Show()
