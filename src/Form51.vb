@@ -266,8 +266,8 @@ Public Class Form51
     End Sub
 
     Sub Kaitou()
-        Dim ia, kaitouti, mokuhyou As Integer
-        Dim maruhikumaru As String = ""
+        Dim kuuhakusu, kaitouti, mokuhyou As Integer
+        Dim kuuhaku As String = ""
         ' After a correct answer, the answer button draws the next question instead of marking
         ' again. Enter cannot do this, because the key handler ignores Enter on an empty box.
         If chanok = True Then
@@ -305,11 +305,11 @@ Public Class Form51
                     ' Pads the log entry to 16 characters so the ○/× marks line up in one column.
                     ' For example, "6-8=-2" is 6 characters, so 10 spaces follow it. An entry of
                     ' 16 or more characters gets no padding.
-                    ia = 16 - (m1st + m2st + "=" + TextBox1.Text).Length
-                    For u = +1 To ia
-                        maruhikumaru = maruhikumaru + " "
+                    kuuhakusu = 16 - (m1st + m2st + "=" + TextBox1.Text).Length
+                    For i = 1 To kuuhakusu
+                        kuuhaku = kuuhaku + " "
                     Next
-                    Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + "=" + TextBox1.Text + maruhikumaru + maru + vbCrLf
+                    Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + "=" + TextBox1.Text + kuuhaku + maru + vbCrLf
                     PictureBox3.Image = img
                     chan = True
                     TextBox1.Text = ""

@@ -413,15 +413,15 @@ Public Class Form55
             End If
         End If
 
-        Dim kuki As String = ""
+        Dim kuuhaku As String = ""
         ' This pads the log line to 16 characters so the marks line up. "5+3-7=1" is 7 long, so 9
-        ' spaces are added. Longer lines get no padding, because the loop does not run when su is
-        ' zero or negative.
-        Dim su As Integer = 16 - (m1st + m2st + m3st + "=" + TextBox1.Text).Length
-        For i As Integer = 1 To su
-            kuki = kuki + " "
+        ' spaces are added. Longer lines get no padding, because the loop does not run when
+        ' kuuhakusu is zero or negative.
+        Dim kuuhakusu As Integer = 16 - (m1st + m2st + m3st + "=" + TextBox1.Text).Length
+        For i As Integer = 1 To kuuhakusu
+            kuuhaku = kuuhaku + " "
         Next
-        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + "=" + TextBox1.Text + kuki + maru + vbCrLf
+        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + "=" + TextBox1.Text + kuuhaku + maru + vbCrLf
 
         ' The mark was drawn into img after it was assigned, so it is assigned again to show the
         ' change.

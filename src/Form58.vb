@@ -289,8 +289,8 @@ Public Class Form58
     ''' </summary>
     Sub Kaitou()
 
-        Dim k, kaitouti, mokuhyou As Integer
-        Dim s As String
+        Dim kuuhakusu, kaitouti, mokuhyou As Integer
+        Dim kuuhaku As String
 
         ' After a correct answer, the next Enter or 解答 click deals a new problem instead of
         ' marking the same one again.
@@ -326,14 +326,14 @@ Public Class Form58
         End If
 
         ' Pads the log line to 16 characters so the marks line up. "5+3-2+7=13" is 10 characters,
-        ' giving 6 spaces. The longest line, "-13-13-13-13=-52", is exactly 16, giving 0. When k
-        ' is zero or less the loop does not run.
-        k = 16 - (m1st + m2st + m3st + m4st + "=" + TextBox1.Text).Length
-        s = ""
-        For i As Integer = 1 To k
-            s = s + " "
+        ' giving 6 spaces. The longest line, "-13-13-13-13=-52", is exactly 16, giving 0. When
+        ' kuuhakusu is zero or less the loop does not run.
+        kuuhakusu = 16 - (m1st + m2st + m3st + m4st + "=" + TextBox1.Text).Length
+        kuuhaku = ""
+        For i As Integer = 1 To kuuhakusu
+            kuuhaku = kuuhaku + " "
         Next
-        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + m4st + "=" + TextBox1.Text + s + maru + vbCrLf
+        Form52.RichTextBox1.Text = Form52.RichTextBox1.Text + m1st + m2st + m3st + m4st + "=" + TextBox1.Text + kuuhaku + maru + vbCrLf
         ' The image is assigned again so the box shows the mark just drawn into the bitmap.
         PictureBox3.Image = img
 

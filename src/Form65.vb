@@ -119,8 +119,8 @@ Public Class Form65
     ''' moves on to the next question.
     ''' </summary>
     Sub Kaitou()
-        Dim numn, kaitouti As Integer
-        Dim sbk As String = ""
+        Dim kuuhakusu, kaitouti As Integer
+        Dim kuuhaku As String = ""
 
         If chanok = True Then
             chan = True : Mondai()
@@ -150,11 +150,11 @@ Public Class Form65
 
                     ' Pads the log line so the marks line up, for example "34=12" has length 5,
                     ' giving 11 spaces. A longer entry gives a negative count and no padding.
-                    numn = 16 - (sst & hht & "=" & TextBox1.Text).Length
-                    For k = 1 To numn
-                        sbk = sbk & " "
+                    kuuhakusu = 16 - (sst & hht & "=" & TextBox1.Text).Length
+                    For k = 1 To kuuhakusu
+                        kuuhaku = kuuhaku & " "
                     Next
-                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text & sst & "×" & hht & "=" & TextBox1.Text & sbk & maru & vbCrLf
+                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text & sst & "×" & hht & "=" & TextBox1.Text & kuuhaku & maru & vbCrLf
                     PictureBox2.Image = img
                     ' Any answer, right or wrong, allows the next question, but a wrong one leaves
                     ' chanok False so the same question can still be retried and logged again.

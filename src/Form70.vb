@@ -322,9 +322,9 @@ Public Class Form70
         Kaitou()
     End Sub
     Public Sub Kaitou()
-        Dim bla, kaitouti As Integer
+        Dim kuuhakusu, kaitouti As Integer
 
-        Dim spc As String = ""
+        Dim kuuhaku As String = ""
         If chanok = True Then
             chan = True
             Mondai()
@@ -356,12 +356,12 @@ Public Class Form70
                     End If
                     ' Pads the log line to 16 characters so the marks line up. "(-3)+(+5)=2" is 11
                     ' long, which gives 5 spaces. Longer lines get no padding.
-                    bla = 16 - (monst + "=" + TextBox1.Text).Length
-                    For Ik = 1 To bla
-                        spc = spc & " "
+                    kuuhakusu = 16 - (monst + "=" + TextBox1.Text).Length
+                    For i = 1 To kuuhakusu
+                        kuuhaku = kuuhaku & " "
                     Next
 
-                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text + monst + "=" + TextBox1.Text + spc + maru + vbCrLf
+                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text + monst + "=" + TextBox1.Text + kuuhaku + maru + vbCrLf
                     PictureBox2.Image = img
 
                     chan = True

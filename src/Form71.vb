@@ -390,8 +390,8 @@ Public Class Form71
     ''' Checks the typed answer against kota, logs the attempt, and ends the run after problem 152.
     ''' </summary>
     Public Sub Kaitou()
-        Dim iii, kaitouti As Integer
-        Dim spw As String = ""
+        Dim kuuhakusu, kaitouti As Integer
+        Dim kuuhaku As String = ""
         ' Once a problem is answered correctly, pressing answer again moves on to a new problem.
         If chanok = True Then
             chan = True
@@ -431,18 +431,18 @@ Public Class Form71
                     ' characters, so 5 spaces are added. " 3×4=12" is 7 characters, so 16 - 7 - 1
                     ' = 8 spaces are added.
                     If monst.IndexOf("×") >= 0 Then
-                        iii = (16 - (monst + "=" + TextBox1.Text).Length) - 1
+                        kuuhakusu = (16 - (monst + "=" + TextBox1.Text).Length) - 1
                     Else
-                        iii = 16 - (monst + "=" + TextBox1.Text).Length
+                        kuuhakusu = 16 - (monst + "=" + TextBox1.Text).Length
                     End If
 
-                    ' When the line is longer than the limit, iii is negative and no spaces are
-                    ' added.
-                    For j As Integer = 1 To iii
-                        spw += " "
+                    ' When the line is longer than the limit, kuuhakusu is negative and no spaces
+                    ' are added.
+                    For j As Integer = 1 To kuuhakusu
+                        kuuhaku += " "
                     Next
 
-                    Form61.RichTextBox1.Text = (Form61.RichTextBox1.Text + monst + "=" + (TextBox1.Text) + spw + maru + vbCrLf)
+                    Form61.RichTextBox1.Text = (Form61.RichTextBox1.Text + monst + "=" + (TextBox1.Text) + kuuhaku + maru + vbCrLf)
 
                     PictureBox2.Image = img
                     ' Any attempt, right or wrong, allows skipping to the next problem.
