@@ -201,42 +201,42 @@ Public Class Form12
 
         g1.FillRectangle(Brushes.White, 0, 0, 260, 356)
         g2.FillRectangle(Brushes.White, 0, 0, 260, 356)
-        Dim hh1, tt1 As Integer
-        tt1 = 90
+        Dim xx, yy As Integer
+        yy = 90
         If ss > 0 Then
             ' The offset depends on digit count: one digit is drawn at x=10, two digits are
             ' shifted to x=-20 so they fit on the 260-wide card.
             If ss.ToString.Length = 1 Then
-                hh1 = 10
+                xx = 10
             Else
-                hh1 = -20
+                xx = -20
             End If
-            g1.DrawString(m1st, fnt, Brushes.Black, hh1, tt1)
+            g1.DrawString(m1st, fnt, Brushes.Black, xx, yy)
         Else
             ' For negatives ToString includes the minus, so "-5" has length 2 and is drawn at
             ' x=20, while "-10" has length 3 and uses -20.
             If ss.ToString.Length = 2 Then
-                hh1 = 20
+                xx = 20
             Else
-                hh1 = -20
+                xx = -20
             End If
-            g1.DrawString(m1st, fnt, Brushes.Black, hh1, tt1)
+            g1.DrawString(m1st, fnt, Brushes.Black, xx, yy)
         End If
         PictureBox27.Image = img1
         If hh > 0 Then
             If hh.ToString.Length = 1 Then
-                hh1 = 10
+                xx = 10
             Else
-                hh1 = -20
+                xx = -20
             End If
-            g2.DrawString(m2st, fnt, Brushes.Black, hh1, tt1)
+            g2.DrawString(m2st, fnt, Brushes.Black, xx, yy)
         Else
             If hh.ToString.Length = 2 Then
-                hh1 = 20
+                xx = 20
             Else
-                hh1 = -20
+                xx = -20
             End If
-            g2.DrawString(m2st, fnt, Brushes.Black, hh1, tt1)
+            g2.DrawString(m2st, fnt, Brushes.Black, xx, yy)
         End If
         PictureBox28.Image = img2
         PictureBox27.Left = 42

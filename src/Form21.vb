@@ -198,29 +198,29 @@ Public Class Form21
         End Select
         g1.FillRectangle(Brushes.White, 0, 0, 256, 356)
         g2.FillRectangle(Brushes.Thistle, 0, 0, 256, 356)
-        Dim mo As Integer
-        Dim tt As Integer = 90
+        Dim xx As Integer
+        Dim yy As Integer = 90
         ' One-digit numbers start further right so they sit near the middle of the 256-pixel card.
         If Math.Abs(ss).ToString.Length = 1 Then
-            mo = 65
+            xx = 65
         Else
-            mo = 20
+            xx = 20
         End If
         If ss > 0 Then
-            g1.DrawString(m1st.Replace("+", "").Replace("-", ""), fnt, Brushes.Black, mo, tt)
+            g1.DrawString(m1st.Replace("+", "").Replace("-", ""), fnt, Brushes.Black, xx, yy)
         Else
-            g1.DrawString(m1st.Replace("+", "").Replace("-", ""), fnt, Brushes.Red, mo, tt)
+            g1.DrawString(m1st.Replace("+", "").Replace("-", ""), fnt, Brushes.Red, xx, yy)
         End If
         PictureBox27.Image = img1
         If Math.Abs(hh).ToString.Length = 1 Then
-            mo = 65
+            xx = 65
         Else
-            mo = 20
+            xx = 20
         End If
         If hh > 0 Then
-            g2.DrawString(m2st.Replace("+", "").Replace("-", ""), fnt, Brushes.Black, mo, tt)
+            g2.DrawString(m2st.Replace("+", "").Replace("-", ""), fnt, Brushes.Black, xx, yy)
         Else
-            g2.DrawString(m2st.Replace("+", "").Replace("-", ""), fnt, Brushes.Red, mo, tt)
+            g2.DrawString(m2st.Replace("+", "").Replace("-", ""), fnt, Brushes.Red, xx, yy)
         End If
         PictureBox28.Image = img2
         ' The sign is stored as a colour word for the log, so "-7 " becomes "赤7 ".

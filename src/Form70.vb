@@ -33,7 +33,7 @@ Public Class Form70
     Dim mondaisu As Integer
     Dim seitousu As Integer
 
-    Dim xx As Integer
+    Dim kakudo As Integer
 
     ''' <summary>
     ''' Problem n of a round is stored at index n (1..100), with its answer at the same index of
@@ -396,9 +396,9 @@ Public Class Form70
         ' -90 begins the sweep at the top. With no limit, or a limit of 0, the face stays blank.
         Dim seigen As Integer
         Dim seigenari As Boolean = Integer.TryParse(TextBox2.Text, seigen)
-        If seigenari AndAlso seigen > 0 Then xx = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else xx = 0
+        If seigenari AndAlso seigen > 0 Then kakudo = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else kakudo = 0
 
-        g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
+        g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, kakudo)
 
         PictureBox3.Image = img2
 

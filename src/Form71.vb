@@ -18,7 +18,7 @@ Public Class Form71
     Public sst, hht, maru, monst As String
     Private chan, chanok, trueok As Boolean
     Private mondaisu, seitousu As Integer
-    Private xx As Integer
+    Private kakudo As Integer
     ''' <summary>
     ''' Problem n (1 to 152) is stored at index n, so index 0 is never filled by Mondai. gdata holds
     ''' the problem text and gdatakai holds its answer.
@@ -483,8 +483,8 @@ Public Class Form71
         ' from the top. With no limit, or a limit of 0, the face stays blank.
         Dim seigen As Integer
         Dim seigenari As Boolean = Int32.TryParse(TextBox2.Text, seigen)
-        If seigenari AndAlso seigen > 0 Then xx = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else xx = 0
-        g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, xx)
+        If seigenari AndAlso seigen > 0 Then kakudo = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else kakudo = 0
+        g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, kakudo)
         PictureBox3.Image = img2
         ' The limit is compared as a number, so "090" is 90 s, and a blank limit never times up.
         ' The 10 ms tick means every whole second is seen.
