@@ -12,24 +12,24 @@ Public Class Form65
 
     Public ss, hh, kota, inkota As Integer
     Public sst, hht, maru As String
-    Dim chan, chanok, trueok As Boolean
+    Dim chan, chanok, choufuku As Boolean
     Public mondaisu, seitousu As Integer
     Public gdata(100) As String
     Public gdatakai(100) As Integer
 
 
     Sub Mondai()
-        trueok = False
+        choufuku = False
         Do
-            trueok = False
+            choufuku = False
             ' sst and hht keep the asked pair for the log line in Kaitou, because ss and hh move
             ' on below.
             sst = ss.ToString : hht = hh.ToString
             gdata(mondaisu + 1) = sst & "×" & hht
             For i = 0 To mondaisu
-                If gdata(i) = gdata(mondaisu + 1) Then trueok = True
+                If gdata(i) = gdata(mondaisu + 1) Then choufuku = True
             Next
-        Loop While trueok = True
+        Loop While choufuku = True
 
         g.FillRectangle(Brushes.White, 0, 0, 170, 170)
         PictureBox2.Image = img

@@ -28,7 +28,7 @@ Public Class Form70
     Dim chan As Boolean
     Dim chanok As Boolean
 
-    Dim trueok As Boolean
+    Dim choufuku As Boolean
 
     Dim mondaisu As Integer
     Dim seitousu As Integer
@@ -43,7 +43,7 @@ Public Class Form70
     Dim gdatakai(100) As Integer
 
     Public Sub Mondai()
-        trueok = False
+        choufuku = False
 
 
         If RadioButton1.Checked = True Then monpattern = 1
@@ -54,7 +54,7 @@ Public Class Form70
         If RadioButton6.Checked = True Then monpattern = 6
 
         Do
-            trueok = False
+            choufuku = False
 
             Select Case monpattern
                 ' Each term is 0..9 with a random sign, and zero is shown without a sign. E.g. ss
@@ -238,9 +238,9 @@ Public Class Form70
             ' filled, and the new entry sits at mondaisu+1, so only earlier problems of this round
             ' count as duplicates and force a redraw.
             For i = 0 To mondaisu
-                If gdata(i) = gdata(mondaisu + 1) Then trueok = True
+                If gdata(i) = gdata(mondaisu + 1) Then choufuku = True
             Next
-        Loop While trueok = True
+        Loop While choufuku = True
 
         g.FillRectangle(Brushes.White, 0, 0, 170, 170)
         PictureBox2.Image = img

@@ -16,7 +16,7 @@ Public Class Form71
     Dim rnd As New Random()
     Private ss, hh, kota, inkota, monpattern As Integer
     Public sst, hht, maru, monst As String
-    Private chan, chanok, trueok As Boolean
+    Private chan, chanok, choufuku As Boolean
     Private mondaisu, seitousu As Integer
     Private kakudo As Integer
     ''' <summary>
@@ -33,7 +33,7 @@ Public Class Form71
     Public Sub Mondai()
 1:
         ' Must be cleared here because the duplicate check jumps back to label 1.
-        trueok = False
+        choufuku = False
         If RadioButton1.Checked = True Then
             monpattern = 1
         End If
@@ -308,10 +308,10 @@ Public Class Form71
         ' or this retry would never end.
         For i = 0 To mondaisu
             If gdata(i) = gdata(mondaisu + 1) Then
-                trueok = True
+                choufuku = True
             End If
         Next
-        If trueok = True Then
+        If choufuku = True Then
             GoTo 1
         End If
 
