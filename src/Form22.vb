@@ -340,10 +340,10 @@ Public Class Form22
         End If
 
         If TextBox1.Text <> "" Then
-            Dim kaitoValue As Integer
+            Dim kaitosu As Integer
             ' An unset sign never equals kotairo, so it is marked wrong. "-5" parses as -5 and
             ' can't equal Math.Abs(kota).
-            If Integer.TryParse(TextBox1.Text, kaitoValue) AndAlso kaitoValue = Math.Abs(kota) And kotairo = iniro Then
+            If Integer.TryParse(TextBox1.Text, kaitosu) AndAlso kaitosu = Math.Abs(kota) And kotairo = iniro Then
                 g.DrawString("○", fnt1, Brushes.Red, -23, 5)
                 maru = "○"
                 okkota = okkota + 1
