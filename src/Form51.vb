@@ -23,12 +23,10 @@ Public Class Form51
             ' Clears the ○/× left on the shared bitmap from the previous answer.
             g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
             PictureBox3.Image = img
-            Dim RandomNumber As Integer
 
             ' Next(1, 27) yields 1 to 26. Values 1 to 13 map to +1 to +13 and 14 to 26 map to -1
             ' to -13, so a card is never 0 and kota stays within -26 to 26.
-            RandomNumber = rnd.Next(1, 27)    '乱数を発生
-            Select Case RandomNumber
+            Select Case rnd.Next(1, 27)    '乱数を発生
                 Case 1
                     PictureBox1.Image = Form4.PictureBox1.Image
                     ss = 1
@@ -135,8 +133,7 @@ Public Class Form51
                     m1st = "-13"
             End Select
 
-            RandomNumber = rnd.Next(1, 27)    '乱数を発生
-            Select Case RandomNumber
+            Select Case rnd.Next(1, 27)    '乱数を発生
                 Case 1
                     PictureBox2.Image = Form4.PictureBox1.Image
                     hh = 1
