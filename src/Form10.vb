@@ -279,7 +279,7 @@ Public Class Form10
             ' The blue component drops by 10 with each report: 200 at question 10, 190 at question
             ' 20, and 0 from question 210 on.
             Form5.BackColor = Color.FromArgb(250, 250, Math.Max(210 - mondaisu, 0))
-            Form5.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" + CStr(Math.Round(CDbl((okkota * 100) / mondaisu), 1, MidpointRounding.AwayFromZero)) + "％です。"
+            Form5.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" + CStr(Math.Round(okkota * 100 / mondaisu, 1, MidpointRounding.AwayFromZero)) + "％です。"
             Form5.Label2.Text = "続けますか？"
             Form5.StartPosition = FormStartPosition.CenterScreen
             Form5.ShowDialog()

@@ -420,7 +420,7 @@ Public Class Form12
             ' 10 per summary: 240 at 10 questions, 200 at 50, and 0 from 250 on.
             Form7.BackColor = Color.FromArgb(230 + rnd.Next(-1, 2) * 25, 230 + rnd.Next(-1, 2) * 25, Math.Max(250 - mondaisu, 0))
             ' Percent is rounded to one decimal, e.g. 23 of 30 gives 76.7.
-            Form7.Label1.Text = "問題" & mondaisu.ToString & "問中の正答数" & okkota.ToString & "で,正答率" & Math.Round(CDbl(okkota * 100) / CDbl(mondaisu), 1, MidpointRounding.AwayFromZero) & "％です。"
+            Form7.Label1.Text = "問題" & mondaisu.ToString & "問中の正答数" & okkota.ToString & "で,正答率" & Math.Round(okkota * 100 / mondaisu, 1, MidpointRounding.AwayFromZero) & "％です。"
 
             Form7.Label2.Text = "続けますか？"
 
@@ -433,7 +433,7 @@ Public Class Form12
 
     Private Sub TextBox1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles TextBox1.KeyPress
         'キー入力可能なのは数字だけで、正負の符号を扱うからマイナス、プラスでもよい
-        If (e.KeyChar < Microsoft.VisualBasic.ChrW(48) OrElse Microsoft.VisualBasic.ChrW(57) < e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back AndAlso e.KeyChar <> Microsoft.VisualBasic.ChrW(43) AndAlso e.KeyChar <> Microsoft.VisualBasic.ChrW(45) Then
+        If (e.KeyChar < "0"c OrElse "9"c < e.KeyChar) AndAlso e.KeyChar <> ControlChars.Back AndAlso e.KeyChar <> "+"c AndAlso e.KeyChar <> "-"c Then
             'Back、符号以外の何らかのキーが押された時は、その入力をキャンセルする
             e.Handled = True
         End If

@@ -377,7 +377,7 @@ Public Class Form21
             Form28.Close()
             ' Next(-2, 2) yields -2 to 1, so the red and green parts range from 180 to 255. Blue
             ' drops by 10 with each report, down to 0 from question 250 on.
-            Form28.BackColor = Color.FromArgb(&HE6 + rnd.Next(-2, 2) * 25, &HE6 + rnd.Next(-2, 2) * 25, Math.Max(250 - mondaisu, 0))
+            Form28.BackColor = Color.FromArgb(230 + rnd.Next(-2, 2) * 25, 230 + rnd.Next(-2, 2) * 25, Math.Max(250 - mondaisu, 0))
             ' Accuracy is rounded to one decimal place, so 17 right out of 30 gives 56.7.
             Form28.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" & Math.Round(okkota * 100 / mondaisu, 1, MidpointRounding.AwayFromZero) & "％です。"
             Form28.Label2.Text = "続けますか？"

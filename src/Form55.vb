@@ -485,7 +485,7 @@ Public Class Form55
         If TextBox3.Text = sw.Elapsed.Minutes.ToString("00") & ":" & sw.Elapsed.Seconds.ToString("00") Then
             Label10.ForeColor = Color.BlueViolet
             Label9.ForeColor = Color.BlueViolet
-            Label10.Text = "の問題数は" & CStr(mondaisu) & "で，正答数は" & CStr(seitousu) & "です。"
+            Label10.Text = "の問題数は" & mondaisu & "で，正答数は" & seitousu & "です。"
             Label6.ForeColor = Color.MidnightBlue
         End If
     End Sub

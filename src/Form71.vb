@@ -483,7 +483,7 @@ Public Class Form71
         ' from the top. With no limit, or a limit of 0, the face stays blank.
         Dim seigen As Integer
         Dim seigenari As Boolean = Int32.TryParse(TextBox2.Text, seigen)
-        If seigenari AndAlso seigen > 0 Then kakudo = CInt(360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen) Else kakudo = 0
+        If seigenari AndAlso seigen > 0 Then kakudo = 360 * (sw.Elapsed.Minutes * 60 + sw.Elapsed.Seconds) / seigen Else kakudo = 0
         g2.FillPie(Brushes.Aqua, 0, 0, 180, 180, -90, kakudo)
         PictureBox3.Image = img2
         ' The limit is compared as a number, so "090" is 90 s, and a blank limit never times up.
