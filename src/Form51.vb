@@ -286,13 +286,13 @@ Public Class Form51
                         ' A retry wipes the mark of the last try first.
                         g.FillRectangle(Brushes.White, 0, 0, PictureBox3.Width, PictureBox3.Height)
                         If kaitouti = kota Then
-                            g.DrawString("○", fnt, Brushes.Red, -23, +5)
+                            g.DrawString("○", fnt, Brushes.Red, -23, 5)
                             maru = "○"
                             seitousu = seitousu + 1
                             Label5.Text = "正答数：" + seitousu.ToString
                             chanok = True
                         Else
-                            g.DrawString("×", fnt, Brushes.Red, -23, +5)
+                            g.DrawString("×", fnt, Brushes.Red, -23, 5)
                             ' A wrong answer leaves chanok False and the cards unchanged. A retry
                             ' is marked against the same kota, while Esc or the question button
                             ' may draw a new pair.

@@ -140,7 +140,7 @@ Public Class Form65
                         If kaitouti = kota Then
                             g.DrawString("○", fntk, Brushes.Red, -23, 5)
                             maru = "○" : seitousu = seitousu + 1
-                            Label5.Text = ("正答数：" & seitousu.ToString)
+                            Label5.Text = "正答数：" & seitousu.ToString
                             chanok = True
                         Else
                             g.DrawString("×", fntk, Brushes.Red, -23, 5)

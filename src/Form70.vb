@@ -66,7 +66,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             sst = "(+" + ss.ToString + ")"
-                            ss = ss
                         Else
                             sst = "(-" + ss.ToString + ")"
                             ss = -1 * ss
@@ -78,7 +77,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             hht = "(+" + hh.ToString + ")"
-                            hh = hh
                         Else
                             hht = "(-" + hh.ToString + ")"
                             hh = -1 * hh
@@ -96,7 +94,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             sst = "(+" + ss.ToString + ")"
-                            ss = ss
                         Else
                             sst = "(-" + ss.ToString + ")"
                             ss = -1 * ss
@@ -108,7 +105,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             hht = "(+" + hh.ToString + ")"
-                            hh = hh
                         Else
                             hht = "(-" + hh.ToString + ")"
                             hh = -1 * hh
@@ -125,7 +121,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             sst = "(+" + ss.ToString + ")"
-                            ss = ss
                         Else
                             sst = "(-" + ss.ToString + ")"
                             ss = -1 * ss
@@ -137,7 +132,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             hht = "(+" + hh.ToString + ")"
-                            hh = hh
                         Else
                             hht = "(-" + hh.ToString + ")"
                             hh = -1 * hh
@@ -162,7 +156,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             sst = ss.ToString
-                            ss = ss
                         Else
                             sst = "-" + ss.ToString
                             ss = -1 * ss
@@ -182,7 +175,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             hht = "+" + hh.ToString
-                            hh = hh
                         Else
                             hht = "-" + hh.ToString
                             hh = -1 * hh
@@ -211,7 +203,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             sst = "(+" + ss.ToString + ")"
-                            ss = ss
                         Else
                             sst = "(-" + ss.ToString + ")"
                             ss = -1 * ss
@@ -223,7 +214,6 @@ Public Class Form70
                     Else
                         If rnd.Next(0, 2) < 1 Then
                             hht = "(+" + hh.ToString + ")"
-                            hh = hh
                         Else
                             hht = "(-" + hh.ToString + ")"
                             hh = -1 * hh
@@ -345,13 +335,13 @@ Public Class Form70
                     ' grading again. A wrong one only sets chan, which leaves the same problem
                     ' open to retries (each one logged) or to Esc/Button1.
                     If kaitouti = kota Then
-                        g.DrawString("○", fntk, Brushes.Red, 0 - 23, 5)
+                        g.DrawString("○", fntk, Brushes.Red, -23, 5)
                         maru = "○"
                         seitousu += 1
                         Label5.Text = "正答数：" + seitousu.ToString
                         chanok = True
                     Else
-                        g.DrawString("×", fntk, Brushes.Red, 0 - 23, 5)
+                        g.DrawString("×", fntk, Brushes.Red, -23, 5)
                         maru = "×"
                     End If
                     ' Pads the log line to 16 characters so the marks line up. "(-3)+(+5)=2" is 11

@@ -53,7 +53,6 @@ Public Class Form71
                 Else
                     If rnd.Next(0, 2) < 1 Then
                         sst = "(+" + ss.ToString + ")"
-                        ss = 1 * ss
                     Else
                         sst = "(-" + ss.ToString + ")"
                         ss = -1 * ss
@@ -66,7 +65,6 @@ Public Class Form71
                 Else
                     If rnd.Next(0, 2) < 1 Then
                         hht = "(+" + hh.ToString + ")"
-                        hh = 1 * hh
                     Else
                         hht = "(-" + hh.ToString + ")"
                         hh = -1 * hh
@@ -77,12 +75,12 @@ Public Class Form71
                 If rnd.Next(0, 2) < 1 Then
                     monst = sst + "-" + hht
                     gdata(mondaisu + 1) = monst
-                    kota = (ss - hh)
+                    kota = ss - hh
                     gdatakai(mondaisu + 1) = kota
                 Else
                     monst = sst + "+" + hht
                     gdata(mondaisu + 1) = monst
-                    kota = (ss + hh)
+                    kota = ss + hh
                     gdatakai(mondaisu + 1) = kota
                 End If
 
@@ -97,7 +95,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 sst = "(+" + ss.ToString + ")"
-                                ss = 1 * ss
                             Else
                                 sst = "(-" + ss.ToString + ")"
                                 ss = -1 * ss
@@ -109,7 +106,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 hht = "(+" + hh.ToString + ")"
-                                hh = 1 * hh
                             Else
                                 hht = "(-" + hh.ToString + ")"
                                 hh = -1 * hh
@@ -119,12 +115,12 @@ Public Class Form71
                         If rnd.Next(0, 2) < 1 Then
                             monst = sst + "-" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss - hh)
+                            kota = ss - hh
                             gdatakai(mondaisu + 1) = kota
                         Else
                             monst = sst + "+" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss + hh)
+                            kota = ss + hh
                             gdatakai(mondaisu + 1) = kota
                         End If
 
@@ -137,7 +133,6 @@ Public Class Form71
                                 ' A positive first term has no "+", so the text reads as a plain
                                 ' expression.
                                 sst = ss.ToString
-                                ss = 1 * ss
                             Else
                                 sst = "-" + ss.ToString
                                 ss = -1 * ss
@@ -158,7 +153,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 hht = "+" + hh.ToString
-                                hh = 1 * hh
                             Else
                                 hht = "-" + hh.ToString
                                 hh = -1 * hh
@@ -169,7 +163,7 @@ Public Class Form71
                         ' For example, "-3+5" gives -3 + 5 = 2.
                         monst = "  " + sst + hht
                         gdata(mondaisu + 1) = monst
-                        kota = (ss + hh)
+                        kota = ss + hh
                         gdatakai(mondaisu + 1) = kota
                 End Select
 
@@ -184,7 +178,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 sst = "(+" + ss.ToString + ")"
-                                ss = 1 * ss
                             Else
                                 sst = "(-" + ss.ToString + ")"
                                 ss = -1 * ss
@@ -196,7 +189,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 hht = "(+" + hh.ToString + ")"
-                                hh = 1 * hh
                             Else
                                 hht = "(-" + hh.ToString + ")"
                                 hh = -1 * hh
@@ -206,12 +198,12 @@ Public Class Form71
                         If rnd.Next(0, 2) < 1 Then
                             monst = sst + "-" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss - hh)
+                            kota = ss - hh
                             gdatakai(mondaisu + 1) = kota
                         Else
                             monst = sst + "+" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss + hh)
+                            kota = ss + hh
                             gdatakai(mondaisu + 1) = kota
                         End If
 
@@ -222,7 +214,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 sst = ss.ToString
-                                ss = 1 * ss
                             Else
                                 sst = "-" + ss.ToString
                                 ss = -1 * ss
@@ -241,7 +232,6 @@ Public Class Form71
                         Else
                             If rnd.Next(0, 2) < 1 Then
                                 hht = "+" + hh.ToString
-                                hh = 1 * hh
                             Else
                                 hht = "-" + hh.ToString
                                 hh = -1 * hh
@@ -251,7 +241,7 @@ Public Class Form71
 
                         monst = "  " + sst + hht
                         gdata(mondaisu + 1) = monst
-                        kota = (ss + hh)
+                        kota = ss + hh
                         gdatakai(mondaisu + 1) = kota
                     Case 4 To 5
                         ' Half of the multiplication problems use unsigned digits, and zero is
@@ -266,7 +256,7 @@ Public Class Form71
 
                             monst = " " + sst + "×" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss * hh)
+                            kota = ss * hh
                             gdatakai(mondaisu + 1) = kota
                         Else
                             ss = rnd.Next(0, 10)
@@ -275,7 +265,6 @@ Public Class Form71
                             Else
                                 If rnd.Next(0, 2) < 1 Then
                                     sst = "(+" + ss.ToString + ")"
-                                    ss = 1 * ss
                                 Else
                                     sst = "(-" + ss.ToString + ")"
                                     ss = -1 * ss
@@ -287,7 +276,6 @@ Public Class Form71
                             Else
                                 If rnd.Next(0, 2) < 1 Then
                                     hht = "(+" + hh.ToString + ")"
-                                    hh = 1 * hh
                                 Else
                                     hht = "(-" + hh.ToString + ")"
                                     hh = -1 * hh
@@ -296,7 +284,7 @@ Public Class Form71
 
                             monst = sst + "×" + hht
                             gdata(mondaisu + 1) = monst
-                            kota = (ss * hh)
+                            kota = ss * hh
                             gdatakai(mondaisu + 1) = kota
                         End If
 
@@ -326,7 +314,7 @@ Public Class Form71
         chan = False
         chanok = False
         mondaisu = mondaisu + 1
-        Label4.Text = ("問題数：" + mondaisu.ToString)
+        Label4.Text = "問題数：" + mondaisu.ToString
         ' Only the first problem starts the clock. Hiding the pattern choice keeps the pattern
         ' fixed for the rest of the run.
         If mondaisu = 1 Then
@@ -442,7 +430,7 @@ Public Class Form71
                         kuuhaku += " "
                     Next
 
-                    Form61.RichTextBox1.Text = (Form61.RichTextBox1.Text + monst + "=" + (TextBox1.Text) + kuuhaku + maru + vbCrLf)
+                    Form61.RichTextBox1.Text = Form61.RichTextBox1.Text + monst + "=" + TextBox1.Text + kuuhaku + maru + vbCrLf
 
                     PictureBox2.Image = img
                     ' Any attempt, right or wrong, allows skipping to the next problem.
