@@ -415,9 +415,9 @@ Public Class Form20
             Form27.Close()
             ' Red and green are each 215, 230 or 245. Blue drops by 10 with each report, for
             ' example 240 at 10 questions and 230 at 20, and is 0 from 250 questions on.
-            Form27.BackColor = Color.FromArgb((230 + rnd.Next(-1, 2) * 15), (230 + rnd.Next(-1, 2) * 15), Max(250 - mondaisu, 0))
+            Form27.BackColor = Color.FromArgb(230 + rnd.Next(-1, 2) * 15, 230 + rnd.Next(-1, 2) * 15, Max(250 - mondaisu, 0))
             Form27.Label1.Text = "問題" + mondaisu.ToString + "問中の正答数" + okkota.ToString + "で,正答率" &
-                (Math.Round((okkota * 100) / mondaisu, 1, MidpointRounding.AwayFromZero)) & "％です。"
+                Math.Round(okkota * 100 / mondaisu, 1, MidpointRounding.AwayFromZero) & "％です。"
             Form27.Label2.Text = "続けますか？"
             Form27.StartPosition = FormStartPosition.CenterScreen
             Form27.ShowDialog()

@@ -270,7 +270,7 @@ Public Class Form22
     Private Sub TextBox1_PreviewKeyDown(sender As Object, e As PreviewKeyDownEventArgs) Handles TextBox1.PreviewKeyDown
         Select Case e.KeyCode
             Case Keys.Escape
-                If Not (mchan) And tchan = True Then
+                If Not mchan And tchan = True Then
                     Mondai()
                 End If
             Case Keys.F1

@@ -431,7 +431,7 @@ Public Class Form55
         Dim mokuhyou As Integer
         ' The target is read again on every answer, so once it is reached the stopwatch stays
         ' stopped and the message repeats on each later answer, right or wrong. A blank target
-        ' never fails the parse check, since it never parses and the timer runs on.
+        ' never parses, so the timer runs on.
         If Integer.TryParse(TextBox2.Text, mokuhyou) AndAlso seitousu >= mokuhyou Then
             sw.Stop()
             Timer1.Enabled = False
