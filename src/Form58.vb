@@ -1,4 +1,3 @@
-Imports System.Diagnostics.Stopwatch
 Public Class Form58
     Dim sw As New Stopwatch()
     Dim img As New Bitmap(170, 170)
